@@ -4,6 +4,30 @@ Option Explicit On
 Partial Public Class ConfigureIncr
 	Inherits DynamicsShared.UserControlBase
 	
+	Private Sub cmbAlgorithm_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAlgorithm.SelectedIndexChanged
+		ControlContext.Algorithm.value = cmbAlgorithm.Text
+	End Sub
+	
+	Private Sub cmbIntegralTimeUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbIntegralTimeUOM.SelectedIndexChanged
+		ControlContext.IntegralTime.Units = cmbIntegralTimeUOM.Text
+		UpdateText(ControlContext.Resolve("IntegralTime"), txtIntegralTime)
+	End Sub
+	
+	Private Sub cmbIntegralTimeUOMH_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbIntegralTimeUOMH.SelectedIndexChanged
+		ControlContext.Honeywell_T1.Units = cmbIntegralTimeUOMH.Text
+		UpdateText(ControlContext.Resolve("Honeywell_T1"), txtT1H)
+	End Sub
+	
+	Private Sub cmbIntegralTimeUOMF_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbIntegralTimeUOMF.SelectedIndexChanged
+		ControlContext.Foxboro_I.Units = cmbIntegralTimeUOMF.Text
+		UpdateText(ControlContext.Resolve("Foxboro_I"), txtIF)
+	End Sub
+	
+	Private Sub cmbIntegralTimeUOMY_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbIntegralTimeUOMY.SelectedIndexChanged
+		ControlContext.Yokogawa_Ti.Units = cmbIntegralTimeUOMY.Text
+		UpdateText(ControlContext.Resolve("Yokogawa_Ti"), txtTiY)
+	End Sub
+	
 	Private Sub cmbDerivTimeUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbDerivTimeUOM.SelectedIndexChanged
 		' The unit is set on the model first, so the refreshed text shows the value in the new
 		' unit. The Resolve name must match the property written.

@@ -28,6 +28,54 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Foxboro_P"), txtPF)
 		End If
 	End Sub
+	Private Sub txtGain_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGain.LostFocus
+		Call Utils.UpdateValue(ControlContext.Resolve("Gain"), txtGain)
+	End Sub
+	Private Sub txtGain_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGain.KeyPress
+		If e.KeyChar = Chr(Keys.Return) Then
+			Call Utils.UpdateValue(ControlContext.Resolve("Gain"), txtGain)
+		End If
+	End Sub
+	Private Sub txtKH_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKH.LostFocus
+		Call Utils.UpdateValue(ControlContext.Resolve("Honeywell_K"), txtKH)
+	End Sub
+	Private Sub txtKH_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtKH.KeyPress
+		If e.KeyChar = Chr(Keys.Return) Then
+			Call Utils.UpdateValue(ControlContext.Resolve("Honeywell_K"), txtKH)
+		End If
+	End Sub
+	Private Sub txtOPMan_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPMan.LostFocus
+		Call Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPMan)
+	End Sub
+	Private Sub txtOPMan_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOPMan.KeyPress
+		If e.KeyChar = Chr(Keys.Return) Then
+			Call Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPMan)
+		End If
+	End Sub
+	Private Sub txtOPManV_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPManV.LostFocus
+		Call Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPManV)
+	End Sub
+	Private Sub txtOPManV_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOPManV.KeyPress
+		If e.KeyChar = Chr(Keys.Return) Then
+			Call Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPManV)
+		End If
+	End Sub
+	Private Sub txtSPo_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSPo.LostFocus
+		Call Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPo)
+	End Sub
+	Private Sub txtSPo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSPo.KeyPress
+		If e.KeyChar = Chr(Keys.Return) Then
+			Call Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPo)
+		End If
+	End Sub
+	Private Sub txtSPoV_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSPoV.LostFocus
+		Call Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPoV)
+	End Sub
+	Private Sub txtSPoV_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSPoV.KeyPress
+		If e.KeyChar = Chr(Keys.Return) Then
+			Call Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPoV)
+		End If
+	End Sub
 	Private Sub txtKY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKY.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Yokogawa_Kp"), txtKY)
 	End Sub

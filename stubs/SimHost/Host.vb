@@ -14,8 +14,8 @@ Public Module Host
         Application.Run(Win)
     End Sub
 
-    ''' <summary>Opens a form view of the block in a window of its own. The plots are empty
-    ''' windows standing in for the host's.</summary>
+    ''' <summary>Opens a form view of the block in a window of its own, with no box of it
+    ''' focused. The plots are empty windows standing in for the host's.</summary>
     Public Function OpenView(ByVal Blk As Block, ByVal View As String) As Form
         Dim Win As New Form With {.Text = Blk.Name & " " & View}
         If Not View.StartsWith("ResultsPlot") Then
@@ -28,6 +28,7 @@ Public Module Host
             AddHandler Win.FormClosed, Sub() Blk.ActiveDocument.Views.Remove(Ctl)
         End If
         Win.Show()
+        Win.Focus()
         Return Win
     End Function
 End Module

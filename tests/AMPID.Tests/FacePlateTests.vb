@@ -1,0 +1,173 @@
+Public Class FacePlateTests
+    Inherits Hosting
+
+    Private Shared Function Value(ByVal Blk As Block, ByVal Name As String) As Object
+        Return Blk.Resolve(Name).value
+    End Function
+
+    <Fact>
+    Public Sub FacePlateShowsAndTakesEntries()
+        Dim Blk As New Block("PID")
+        Blk.Resolve("PVmax").value = 200
+        Dim View = Open(Of AMPID.FacePlate)(Blk, "FacePlate")
+        Pump()
+        Assert.Equal("PID1", View.FindForm().Text)
+        Assert.Equal("50", View.txtSP.Text)
+        Assert.Equal("50.0", View.txtPV.Text)
+        Assert.Equal(25, View.tbx_SP.Width)
+        Assert.Equal("Set Point", View.ToolTip1.GetToolTip(View.lblSP))
+        Assert.True(View.rd_Auto.Checked)
+        Assert.True(View.txtOP.ReadOnly)
+
+        Enter(View.txtSP, "100")
+        Assert.Equal(100.0, Value(Blk, "SP"))
+        Assert.Equal(100.0, Value(Blk, "SPo"))
+        Assert.Equal(50.0, Value(Blk, "SPs"))
+        Leave(View.txtSP, "abc")
+        Assert.Equal(100.0, Value(Blk, "SP"))
+
+        View.rd_Manual.Checked = True
+        Assert.Equal(1.0, Value(Blk, "AutoMan"))
+        Assert.False(View.txtOP.ReadOnly)
+        Enter(View.txtOP, "30")
+        Assert.Equal(30.0, Value(Blk, "OPman"))
+        Assert.Equal(30.0, Value(Blk, "OP"))
+        Assert.Equal(30.0, Value(Blk, "OPs"))
+    End Sub
+
+    <Fact>
+    Public Sub FacePlateIncrShowsAndTakesEntries()
+        Dim Blk As New Block("PIDIncr")
+        Blk.Resolve("PVmax").value = 200
+        Dim View = Open(Of AMPID.FacePlateIncr)(Blk, "FacePlate")
+        Pump()
+        Assert.Equal("PIDIncr1", View.FindForm().Text)
+        Assert.Equal("50", View.txtSP.Text)
+        Assert.Equal(View.tbx_SPB.Width \ 4, View.tbx_SP.Width)
+
+        Enter(View.txtSP, "100")
+        Assert.Equal(100.0, Value(Blk, "SP"))
+        Assert.Equal(100.0, Value(Blk, "SPo"))
+        Assert.Equal(50.0, Value(Blk, "SPs"))
+        Enter(View.txtSP, "abc")
+        Assert.Equal(100.0, Value(Blk, "SPo"))
+
+        View.rd_Manual.Checked = True
+        Assert.False(View.txtOP.ReadOnly)
+        Enter(View.txtOP, "30")
+        Assert.Equal(30.0, Value(Blk, "OPman"))
+        Assert.Equal(30.0, Value(Blk, "OPss"))
+        Assert.Equal(30.0, Value(Blk, "OPs"))
+
+        Blk.Resolve("InitMaster").value = "Yes"
+        View.rd_Cascade.Checked = True
+        Assert.Equal(0.0, Value(Blk, "AutoMan"))
+        Assert.Equal(1.0, Value(Blk, "Cascade"))
+        Assert.True(View.txtSP.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub CompactFacePlateShowsAndTakesEntries()
+        Dim Blk As New Block("PID")
+        Blk.Resolve("PVmax").value = 200
+        Dim View = Open(Of AMPID.CompactFacePlate)(Blk, "CompactFacePlate")
+        Pump()
+        Assert.Equal("PID1", View.FindForm().Text)
+        Assert.Equal("50", View.txtSP.Text)
+        Assert.True(View._OptMode_0.Checked)
+
+        Enter(View.txtSP, "100")
+        Assert.Equal(100.0, Value(Blk, "SP"))
+        Assert.Equal(50.0, Value(Blk, "SPs"))
+        Enter(View.txtSP, "abc")
+        Assert.Equal(100.0, Value(Blk, "SPo"))
+
+        View._OptMode_1.Checked = True
+        Assert.Equal(1.0, Value(Blk, "AutoMan"))
+        Enter(View.txtOP, "30")
+        Assert.Equal(30.0, Value(Blk, "OP"))
+        Assert.Equal(30.0, Value(Blk, "OPs"))
+        Blk.Resolve("Bumpless").value = "Yes"
+        Pump()
+        Assert.True(View.txtSP.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub CompactFacePlateIncrShowsAndTakesEntries()
+        Dim Blk As New Block("PIDIncr")
+        Blk.Resolve("PVmax").value = 200
+        Dim View = Open(Of AMPID.CompactFacePlateIncr)(Blk, "CompactFacePlate")
+        Pump()
+        Assert.Equal("PIDIncr1", View.FindForm().Text)
+        Assert.Equal("50.0", View.txtOP.Text)
+
+        Enter(View.txtSP, "100")
+        Assert.Equal(100.0, Value(Blk, "SP"))
+        Assert.Equal(50.0, Value(Blk, "SPs"))
+        Enter(View.txtSP, "abc")
+        Assert.Equal(100.0, Value(Blk, "SPo"))
+
+        View._OptMode_1.Checked = True
+        Enter(View.txtOP, "30")
+        Assert.Equal(30.0, Value(Blk, "OPss"))
+        Assert.Equal(30.0, Value(Blk, "OPs"))
+        View._OptMode_2.Checked = True
+        Assert.Equal(1.0, Value(Blk, "Cascade"))
+        Assert.True(View.txtSP.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub PercentEntryIsConvertedOverTheRangeAndSPsIsClamped()
+        Dim Blk As New Block("PID")
+        Blk.Resolve("PVmax").value = 200
+        Blk.Resolve("PercentSP").value = True
+        Blk.Resolve("SPo").value = 10
+        Dim View = Open(Of AMPID.CompactFacePlate)(Blk, "CompactFacePlate")
+        Enter(View.txtSP, "25")
+        Assert.Equal(50.0, Value(Blk, "SP"))
+        Assert.Equal(25.0, Value(Blk, "SPs"))
+        Pump()
+        Assert.Equal("Set Point (%)", View.ToolTip1.GetToolTip(View.lblSP))
+
+        Blk.Resolve("PercentSP").value = False
+        Enter(View.txtSP, "300")
+        Assert.Equal(300.0, Value(Blk, "SPo"))
+        Assert.Equal(100.0, Value(Blk, "SPs"))
+    End Sub
+
+    <Fact>
+    Public Sub AValueTypedEqualToTheCurrentOneIsNudged()
+        Dim Blk As New Block("PID")
+        Dim View = Open(Of AMPID.FacePlate)(Blk, "FacePlate")
+        Enter(View.txtSP, "50")
+        Assert.Equal(50.00005, CDbl(Value(Blk, "SPo")), 6)
+    End Sub
+
+    <Fact>
+    Public Sub PercentButtonSetsAllFlagsAndTheMenuOneFlag()
+        Dim Blk As New Block("PIDIncr")
+        Dim View = Open(Of AMPID.FacePlateIncr)(Blk, "FacePlate")
+        View.rd_Percent.CheckState = CheckState.Checked
+        For Each Flag In {"Percent", "PercentSP", "PercentPV", "PercentOP"}
+            Assert.True(Value(Blk, Flag))
+        Next
+        Raise(View.lblPV, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+        Assert.True(View.mnuPercent.Checked)
+        View.mnuProcess.PerformClick()
+        Assert.False(Value(Blk, "PercentPV"))
+        Assert.True(Value(Blk, "PercentSP"))
+    End Sub
+
+    <Fact>
+    Public Sub ButtonsLaunchTheirViews()
+        Dim View = Open(Of AMPID.FacePlateIncr)(New Block("PIDIncr"), "FacePlate")
+        View.bt_Configure.PerformClick()
+        View.bt_Plot.PerformClick()
+        View.rd_Percent.CheckState = CheckState.Checked
+        View.bt_Plot.PerformClick()
+        Dim Opened = Application.OpenForms.Cast(Of Form)
+        Assert.Contains(Opened, Function(Win) TypeOf Win.Controls(0) Is AMPID.ConfigureIncr)
+        Assert.Contains(Opened, Function(Win) Win.Text = "PIDIncr1 ResultsPlot")
+        Assert.Contains(Opened, Function(Win) Win.Text = "PIDIncr1 ResultsPlotPercent")
+    End Sub
+End Class
