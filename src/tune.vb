@@ -63,6 +63,11 @@ Partial Public Class Tune
 	Dim UltimateGain As Single
 	Dim UltimatePeriod As Single
 	Dim Action As String
+	''' <summary>
+	''' The course of a test: (time in minutes, PVs) from its start, one pair per host step.
+	''' </summary>
+	Dim TestTimes As New List(Of Single)
+	Dim TestPVs As New List(Of Single)
 
 	Dim IsInit As Boolean = False
 
@@ -869,6 +874,71 @@ InitError:
         txtStatus.Text = "Ready to test"
     End Sub
 
+    ''' <summary>
+    ''' Turns the recorded test into loop characteristics. Open loop: the gain is the PVs change
+    ''' over the OP step; the times at which PVs has made 28.3 % and 63.2 % of that change give the
+    ''' time constant, 1.5 (t63 - t28), and the dead time, t63 - start - time constant. Closed loop:
+    ''' over the last full cycle about the mid level, the PVs amplitude a and the relay amplitude h
+    ''' give the ultimate gain 4h / (pi a), and the cycle's length the ultimate period.
+    ''' </summary>
+    Private Sub CalcResults()
+        Dim i As Integer
+        If optOpenLoop.Checked Then
+            Dim StepSize As Single = If(cmbStepDir.Text = "down", -StepPercent, StepPercent)
+            Dim dPV As Single = PVsLast - PVsStart
+            If dPV = 0 Then
+                Utils.ADMsgBox("The PV did not change during the test.", MsgBoxStyle.Exclamation, "No test results")
+                Exit Sub
+            End If
+            Dim t28 As Single = TimeToReach(0.283 * Math.Abs(dPV))
+            Dim t63 As Single = TimeToReach(0.632 * Math.Abs(dPV))
+            OpenLoopGain = dPV / StepSize
+            TimeConstant = 1.5 * (t63 - t28)
+            DeadTime = Math.Max(t63 - TimeStart - TimeConstant, 0)
+            txtOpenLoopGain.Text = Utils.FormatAsString(OpenLoopGain, "#########0.######")
+            txtTimeConstant.Text = Utils.FormatAsString(TimeFromMin(TimeConstant, cmbTimeConstantUOM.Text), "#########0.######")
+            txtDeadTime.Text = Utils.FormatAsString(TimeFromMin(DeadTime, cmbDeadTimeUOM.Text), "#########0.######")
+        Else
+            Dim Mid As Single = (TestPVs.Max() + TestPVs.Min()) / 2
+            Dim Crossings As New List(Of Single)
+            Dim CrossingIndex As New List(Of Integer)
+            For i = 1 To TestPVs.Count - 1
+                If TestPVs(i - 1) < Mid And TestPVs(i) >= Mid Then
+                    Crossings.Add(TestTimes(i - 1) + (TestTimes(i) - TestTimes(i - 1)) * (Mid - TestPVs(i - 1)) / (TestPVs(i) - TestPVs(i - 1)))
+                    CrossingIndex.Add(i)
+                End If
+            Next
+            If Crossings.Count < 2 Then
+                Utils.ADMsgBox("The PV did not complete a cycle during the test.", MsgBoxStyle.Exclamation, "No test results")
+                Exit Sub
+            End If
+            i = CrossingIndex.Count - 2
+            Dim Cycle = TestPVs.GetRange(CrossingIndex(i), CrossingIndex(i + 1) - CrossingIndex(i))
+            UltimateGain = 4 * ControlContext.h.value / (Math.PI * (Cycle.Max() - Cycle.Min()) / 2)
+            UltimatePeriod = Crossings(i + 1) - Crossings(i)
+            txtUltimateGain.Text = Utils.FormatAsString(UltimateGain, "#########0.######")
+            txtUltimatePeriod.Text = Utils.FormatAsString(TimeFromMin(UltimatePeriod, cmbUltimatePeriodUOM.Text), "#########0.######")
+        End If
+        CalcParamsEnabled()
+    End Sub
+
+    ''' <summary>
+    ''' The first recorded time, interpolated between samples, at which PVs is Change away from
+    ''' its value at the start.
+    ''' </summary>
+    Private Function TimeToReach(ByVal Change As Single) As Single
+        Dim i As Integer
+        Dim Before, After As Single
+        For i = 1 To TestPVs.Count - 1
+            Before = Math.Abs(TestPVs(i - 1) - PVsStart)
+            After = Math.Abs(TestPVs(i) - PVsStart)
+            If After >= Change Then
+                Return TestTimes(i - 1) + (TestTimes(i) - TestTimes(i - 1)) * (Change - Before) / (After - Before)
+            End If
+        Next
+        Return TestTimes(TestTimes.Count - 1)
+    End Function
+
     Private Sub RestoreSettings()
         ControlContext.AutoMan.value = AutoManStart
         ControlContext.OPman.value = OPmanStart
@@ -891,10 +961,14 @@ InitError:
         OPmanStart = ControlContext.OPman.value
         SPStart = ControlContext.SP.value
         AutoManStart = ControlContext.AutoMan.value
-        TimeStart = ControlContext.Application.Simulation.Time
+        TimeStart = TimeToMin(CSng(ControlContext.Application.Simulation.Time), "hr")
         PVsStart = ControlContext.PVs.value
         TimeLast = TimeStart
         PVsLast = PVsStart
+        TestTimes.Clear()
+        TestPVs.Clear()
+        TestTimes.Add(TimeStart)
+        TestPVs.Add(PVsStart)
 
         If optOpenLoop.Checked Then
             ControlContext.AutoMan.value = 1
@@ -1085,7 +1159,10 @@ SetKey:
 	Private Sub AspenCustomModelerLibrary_IAspenModelerEvents_OnStepComplete() Implements AspenCustomModelerLibrary.IAspenModelerEvents.OnStepComplete
 		Dim TimeNext As Single
 		If (txtStatus.Text = "Testing") Then
-			TimeNext = ControlContext.Application.Simulation.Time
+			TimeNext = TimeToMin(CSng(ControlContext.Application.Simulation.Time), "hr")
+			PVsLast = ControlContext.PVs.value
+			TestTimes.Add(TimeNext)
+			TestPVs.Add(PVsLast)
 		End If
 		TimePrevious = TimeNext
 	End Sub

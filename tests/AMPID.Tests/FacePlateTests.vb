@@ -163,10 +163,12 @@ Public Class FacePlateTests
         Dim View = Open(Of AMPID.FacePlateIncr)(New Block("PIDIncr"), "FacePlate")
         View.bt_Configure.PerformClick()
         View.bt_Plot.PerformClick()
+        View.btTune.PerformClick()
         View.rd_Percent.CheckState = CheckState.Checked
         View.bt_Plot.PerformClick()
         Dim Opened = Application.OpenForms.Cast(Of Form)
         Assert.Contains(Opened, Function(Win) TypeOf Win.Controls(0) Is AMPID.ConfigureIncr)
+        Assert.Contains(Opened, Function(Win) TypeOf Win.Controls(0) Is AMPID.Tune)
         Assert.Contains(Opened, Function(Win) Win.Text = "PIDIncr1 ResultsPlot")
         Assert.Contains(Opened, Function(Win) Win.Text = "PIDIncr1 ResultsPlotPercent")
     End Sub
