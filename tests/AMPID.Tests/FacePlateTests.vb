@@ -167,8 +167,8 @@ Public Class FacePlateTests
         View.rd_Percent.CheckState = CheckState.Checked
         View.bt_Plot.PerformClick()
         Dim Opened = Application.OpenForms.Cast(Of Form)
-        Assert.Contains(Opened, Function(Win) TypeOf Win.Controls(0) Is AMPID.ConfigureIncr)
-        Assert.Contains(Opened, Function(Win) TypeOf Win.Controls(0) Is AMPID.Tune)
+        Assert.Contains(Opened, Function(Win) Win.Controls.OfType(Of AMPID.ConfigureIncr).Any())
+        Assert.Contains(Opened, Function(Win) Win.Controls.OfType(Of AMPID.Tune).Any())
         Assert.Contains(Opened, Function(Win) Win.Text = "PIDIncr1 ResultsPlot")
         Assert.Contains(Opened, Function(Win) Win.Text = "PIDIncr1 ResultsPlotPercent")
     End Sub
