@@ -5,6 +5,17 @@ Public Class FacePlateTests
         Return Blk.Resolve(Name).value
     End Function
 
+    ' With PVmax 200, an SP of 100 is 50 % of the range; text that is no number writes nothing.
+    Private Shared Sub EnterSetPoint(ByVal Blk As Block, ByVal Box As TextBox)
+        Enter(Box, "100")
+        Assert.Equal(100.0, Value(Blk, "SP"))
+        Assert.Equal(100.0, Value(Blk, "SPo"))
+        Assert.Equal(50.0, Value(Blk, "SPs"))
+        Leave(Box, "abc")
+        Assert.Equal(100.0, Value(Blk, "SP"))
+        Assert.Equal(100.0, Value(Blk, "SPo"))
+    End Sub
+
     <Fact>
     Public Sub FacePlateShowsAndTakesEntries()
         Dim Blk As New Block("PID")
@@ -19,12 +30,7 @@ Public Class FacePlateTests
         Assert.True(View.rd_Auto.Checked)
         Assert.True(View.txtOP.ReadOnly)
 
-        Enter(View.txtSP, "100")
-        Assert.Equal(100.0, Value(Blk, "SP"))
-        Assert.Equal(100.0, Value(Blk, "SPo"))
-        Assert.Equal(50.0, Value(Blk, "SPs"))
-        Leave(View.txtSP, "abc")
-        Assert.Equal(100.0, Value(Blk, "SP"))
+        EnterSetPoint(Blk, View.txtSP)
 
         View.rd_Manual.Checked = True
         Assert.Equal(1.0, Value(Blk, "AutoMan"))
@@ -45,12 +51,7 @@ Public Class FacePlateTests
         Assert.Equal("50", View.txtSP.Text)
         Assert.Equal(View.tbx_SPB.Width \ 4, View.tbx_SP.Width)
 
-        Enter(View.txtSP, "100")
-        Assert.Equal(100.0, Value(Blk, "SP"))
-        Assert.Equal(100.0, Value(Blk, "SPo"))
-        Assert.Equal(50.0, Value(Blk, "SPs"))
-        Enter(View.txtSP, "abc")
-        Assert.Equal(100.0, Value(Blk, "SPo"))
+        EnterSetPoint(Blk, View.txtSP)
 
         View.rd_Manual.Checked = True
         Assert.False(View.txtOP.ReadOnly)
@@ -76,11 +77,7 @@ Public Class FacePlateTests
         Assert.Equal("50", View.txtSP.Text)
         Assert.True(View._OptMode_0.Checked)
 
-        Enter(View.txtSP, "100")
-        Assert.Equal(100.0, Value(Blk, "SP"))
-        Assert.Equal(50.0, Value(Blk, "SPs"))
-        Enter(View.txtSP, "abc")
-        Assert.Equal(100.0, Value(Blk, "SPo"))
+        EnterSetPoint(Blk, View.txtSP)
 
         View._OptMode_1.Checked = True
         Assert.Equal(1.0, Value(Blk, "AutoMan"))
@@ -101,11 +98,7 @@ Public Class FacePlateTests
         Assert.Equal("PIDIncr1", View.FindForm().Text)
         Assert.Equal("50.0", View.txtOP.Text)
 
-        Enter(View.txtSP, "100")
-        Assert.Equal(100.0, Value(Blk, "SP"))
-        Assert.Equal(50.0, Value(Blk, "SPs"))
-        Enter(View.txtSP, "abc")
-        Assert.Equal(100.0, Value(Blk, "SPo"))
+        EnterSetPoint(Blk, View.txtSP)
 
         View._OptMode_1.Checked = True
         Enter(View.txtOP, "30")
