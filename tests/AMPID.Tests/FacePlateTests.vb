@@ -152,6 +152,14 @@ Public Class FacePlateTests
     End Sub
 
     <Fact>
+    Public Sub ASmallRangeIsWarnedOfOnce()
+        Dim Blk As New Block("PIDIncr")
+        Blk.Resolve("PVmax").value = 0
+        Dim View = Open(Of AMPID.FacePlateIncr)(Blk, "FacePlate")
+        Assert.Equal({"PV Range Warning"}, Answering(Sub() Pump(1600)))
+    End Sub
+
+    <Fact>
     Public Sub ButtonsLaunchTheirViews()
         Dim View = Open(Of AMPID.FacePlateIncr)(New Block("PIDIncr"), "FacePlate")
         View.bt_Configure.PerformClick()

@@ -39,6 +39,22 @@ Public MustInherit Class Hosting
         Box.SelectedIndex = Box.Items.IndexOf(Item)
     End Sub
 
+    ' Runs Action, closing each message box it shows; returns the boxes' titles.
+    Protected Shared Function Answering(ByVal Action As Action) As List(Of String)
+        Dim Titles As New List(Of String)
+        Dim Closer As New Timer With {.Interval = 50}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Box In Application.OpenForms.Cast(Of Form).Where(Function(Win) Win.Modal).ToArray()
+                                        Titles.Add(Box.Text)
+                                        Box.Close()
+                                    Next
+                                End Sub
+        Closer.Start()
+        Action()
+        Closer.Dispose()
+        Return Titles
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each Win In Application.OpenForms.Cast(Of Form).ToArray()
             Win.Close()

@@ -73,6 +73,21 @@ Public Class TuneTests
     End Sub
 
     <Fact>
+    Public Sub ATestWithoutAResponseGivesNoResults()
+        View.cmdStartTest.PerformClick()
+        PlayProcess(Function(t) 50)
+        Assert.Equal({"No test results"}, Answering(Sub() View.cmdFinishTest.PerformClick()))
+        Assert.Equal("", View.txtOpenLoopGain.Text)
+        Assert.Equal(0.0, Blk.Resolve("AutoMan").value)
+
+        View.optClosedLoop.Checked = True
+        View.cmdStartTest.PerformClick()
+        PlayProcess(Function(t) 50 + t / 10)
+        Assert.Equal({"No test results"}, Answering(Sub() View.cmdFinishTest.PerformClick()))
+        Assert.Equal("", View.txtUltimateGain.Text)
+    End Sub
+
+    <Fact>
     Public Sub PidTuningIsConvertedToTheControllersAlgorithm()
         View.optClosedLoop.Checked = True
         Leave(View.txtUltimateGain, "3.4")
