@@ -904,7 +904,7 @@ InitError:
             Dim CrossingIndex As New List(Of Integer)
             For i = 1 To TestPVs.Count - 1
                 If TestPVs(i - 1) < Mid And TestPVs(i) >= Mid Then
-                    Crossings.Add(TestTimes(i - 1) + (TestTimes(i) - TestTimes(i - 1)) * (Mid - TestPVs(i - 1)) / (TestPVs(i) - TestPVs(i - 1)))
+                    Crossings.Add(TimeBetween(i, (Mid - TestPVs(i - 1)) / (TestPVs(i) - TestPVs(i - 1))))
                     CrossingIndex.Add(i)
                 End If
             Next
@@ -933,10 +933,17 @@ InitError:
             Before = Math.Abs(TestPVs(i - 1) - PVsStart)
             After = Math.Abs(TestPVs(i) - PVsStart)
             If After >= Change Then
-                Return TestTimes(i - 1) + (TestTimes(i) - TestTimes(i - 1)) * (Change - Before) / (After - Before)
+                Return TimeBetween(i, (Change - Before) / (After - Before))
             End If
         Next
         Return TestTimes(TestTimes.Count - 1)
+    End Function
+
+    ''' <summary>
+    ''' The time the given fraction of the way from recorded sample i - 1 to sample i.
+    ''' </summary>
+    Private Function TimeBetween(ByVal i As Integer, ByVal Fraction As Single) As Single
+        Return TestTimes(i - 1) + (TestTimes(i) - TestTimes(i - 1)) * Fraction
     End Function
 
     Private Sub RestoreSettings()
