@@ -188,17 +188,17 @@ Private Sub UpdateForm()
         ' In cascade, make sure that the setpoint 
         ' is read-only displaying the value sent from another block.
         txtSP.ReadOnly = True
-        txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        txtSP.BackColor = System.Drawing.SystemColors.Control
         txtSP.Text = PVPU
     ElseIf ForceOn = ModeOn And ControlContext.Bumpless.value = "Yes" Then
        ' In Auto with bumpless=yes then SP is read-only
         txtSP.ReadOnly = True
-        txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        txtSP.BackColor = System.Drawing.SystemColors.Control
         txtSP.Text = PVPU
     Else
         ' In other modes, we can edit the value
         txtSP.ReadOnly = False
-        txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        txtSP.BackColor = System.Drawing.SystemColors.Window
         ' Text is updated only when the block is not focused 
         ' or the user clicked outside the control using the mouse. 
         ' This way the control's text boxes do not lose focus 
@@ -260,13 +260,13 @@ Private Sub UpdateForm()
     '
     If (ForceOn = ModeOn) Then
         txtOP.ReadOnly = False
-        txtOP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+        txtOP.BackColor = System.Drawing.SystemColors.Window
         ' The same rule as for SP applies: in manual mode an OP edit in progress is not
         ' overwritten.
         If Not txtOP.Focused Or Not ControlHasFocus Then txtOP.Text = SPPU
     Else
         txtOP.ReadOnly = True
-        txtOP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+        txtOP.BackColor = System.Drawing.SystemColors.Control
         ' Outside manual mode the OP box always tracks the block output.
         txtOP.Text = SPPU
     End If

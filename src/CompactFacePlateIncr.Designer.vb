@@ -91,7 +91,6 @@ Partial Class CompactFacePlateIncr
 		'
 		'mnuUOM
 		'
-		Me.mnuUOM.DropDown = Me.ContextMenuStrip1
 		Me.mnuUOM.Name = "mnuUOM"
 		Me.mnuUOM.Size = New System.Drawing.Size(32, 19)
 		Me.mnuUOM.Text = "UOM"

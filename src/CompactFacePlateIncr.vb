@@ -203,19 +203,19 @@ Imports DynamicsShared
             ' read-only and rewritten on every tick.
             If Am = CAS_ Then
                 txtSP.ReadOnly = True
-                ' The two OLE system colours mark a box as read-only (&H8000000F) or editable
-                ' (&H80000005).
-                txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                ' The two system colours mark a box as read-only (Control) or editable
+                ' (Window).
+                txtSP.BackColor = System.Drawing.SystemColors.Control
                 txtSP.Text = sVal
             ElseIf (Am = MAN_) And ControlContext.PVTrack.value = "Yes" Then
                 txtSP.ReadOnly = True
-                txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                txtSP.BackColor = System.Drawing.SystemColors.Control
                 txtSP.Text = sVal
             Else
                 'No tracking
                 txtSP.ReadOnly = False
 
-                txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                txtSP.BackColor = System.Drawing.SystemColors.Window
                 ' While the user is typing in the focused box, the 500 ms timer must not overwrite
                 ' the entry. When ControlHasFocus is False the box is refreshed regardless.
                 If Not IsActive(txtSP) Or (ControlHasFocus <> True) Then
@@ -265,7 +265,7 @@ Imports DynamicsShared
             End If
             If Am = MAN_ Then
                 txtOP.ReadOnly = False
-                txtOP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                txtOP.BackColor = System.Drawing.SystemColors.Window
                 ' Same guard as for SP: a manual output being typed is not replaced by the timer
                 ' refresh.
                 If Not IsActive(txtOP) Or (ControlHasFocus <> True) Then
@@ -273,7 +273,7 @@ Imports DynamicsShared
                 End If
             Else
                 txtOP.ReadOnly = True
-                txtOP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                txtOP.BackColor = System.Drawing.SystemColors.Control
                 txtOP.Text = sVal
             End If
 

@@ -119,17 +119,17 @@ Public Class FacePlate
         ' The setpoint is read-only in cascade, and in manual when Bumpless is "Yes".
         If AutoMan = Cascade Then
             txtSP.ReadOnly = True
-            ' OLE system colours: &H8000000F is the button face (read-only look) and &H80000005
-            ' the window background (editable look).
-            txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            ' System colours: the button face (Control) is the read-only look and the window
+            ' background (Window) the editable look.
+            txtSP.BackColor = System.Drawing.SystemColors.Control
             txtSP.Text = Lab
         ElseIf AutoMan = MAN And ControlContext.Bumpless.value = "Yes" Then
             txtSP.ReadOnly = True
-            txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            txtSP.BackColor = System.Drawing.SystemColors.Control
             txtSP.Text = Lab
         Else
             txtSP.ReadOnly = False
-            txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            txtSP.BackColor = System.Drawing.SystemColors.Window
             ' A box being typed in is not overwritten by the 500 ms refresh unless ControlHasFocus
             ' is False.
             If Not IsActive(txtSP) Or Not ControlHasFocus Then
@@ -191,13 +191,13 @@ Public Class FacePlate
 
         If AutoMan = MAN Then
             txtOP.ReadOnly = False
-            txtOP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            txtOP.BackColor = System.Drawing.SystemColors.Window
             If Not IsActive(txtOP) Or Not ControlHasFocus Then
                 txtOP.Text = OPStr
             End If
         Else
             txtOP.ReadOnly = True
-            txtOP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            txtOP.BackColor = System.Drawing.SystemColors.Control
             txtOP.Text = OPStr
         End If
 

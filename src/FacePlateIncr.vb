@@ -120,17 +120,17 @@ CleanUp:
             ' the user may edit it.
             If (AutoMan = enumCascade) Then
                 txtSP.ReadOnly = True
-                ' FromOle with the high bit set picks a system colour: the control face for
-                ' read-only boxes and the window background for editable ones.
-                txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                ' The system colours mark the box: the control face for read-only boxes and the
+                ' window background for editable ones.
+                txtSP.BackColor = System.Drawing.SystemColors.Control
                 txtSP.Text = SpText
             ElseIf ((AutoMan = enumMan) And (ControlContext.PVTrack.value = "Yes")) Then
                 txtSP.ReadOnly = True
-                txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                txtSP.BackColor = System.Drawing.SystemColors.Control
                 txtSP.Text = SpText
             Else
                 txtSP.ReadOnly = False
-                txtSP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                txtSP.BackColor = System.Drawing.SystemColors.Window
                 ' The text is only replaced when the box is not focused or the control lacks
                 ' focus, so the 500 ms refresh does not overwrite what the user is typing.
                 If Not txtSP.Focused Or Not ControlHasFocus Then
@@ -226,13 +226,13 @@ CleanUp:
             ' OP is editable only in manual mode.
             If AutoMan = enumMan Then
                 txtOP.ReadOnly = False
-                txtOP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                txtOP.BackColor = System.Drawing.SystemColors.Window
                 If (Not txtOP.Focused Or Not ControlHasFocus) Then
                     txtOP.Text = OpStr
                 End If
             Else
                 txtOP.ReadOnly = True
-                txtOP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                txtOP.BackColor = System.Drawing.SystemColors.Control
                 txtOP.Text = OpStr
             End If
 

@@ -134,13 +134,14 @@ Partial Public Class Tune
         Utils.InitCboUOM(cmbIMCLambdaUOM, ControlContext.IntegralTime)
 
         cmbStepDir.Text = "up"
+        ' Setting these texts fires the SelectedIndexChanged handlers, because IsInit is already
+        ' True from the constructor. The rules are set before the controller types, while no type
+        ' is chosen: IMC removes P, Tyreus-Luyben strips cmbControllerType2 down to PI alone, and
+        ' then PI is chosen in both.
+        cmbTuningRule.Text = "IMC"
+        cmbTuningRule2.Text = "Tyreus-Luyben"
         cmbControllerType.Text = "PI"
         cmbControllerType2.Text = "PI"
-        cmbTuningRule.Text = "IMC"
-        ' Setting these texts fires the SelectedIndexChanged handlers, because IsInit is already
-        ' True from the constructor. Controller type is set to PI before the rule is set to IMC,
-        ' so only P is removed. Tyreus-Luyben then strips cmbControllerType2 down to PI alone.
-        cmbTuningRule2.Text = "Tyreus-Luyben"
         IMCLambda = 0.0000000001
         StepPercent = 5
         StepPercent2 = 5

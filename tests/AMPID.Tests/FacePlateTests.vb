@@ -16,6 +16,24 @@ Public Class FacePlateTests
         Assert.Equal(100.0, Value(Blk, "SPo"))
     End Sub
 
+    ' Opens the PV label's menu as a right-click does, lets it paint and chooses Percent: the PV
+    ' box then shows the block's PVs.
+    Private Shared Sub ShowPVInPercent(ByVal Blk As Block, ByVal Label As Label, ByVal Percent As ToolStripMenuItem, ByVal PV As TextBox)
+        Blk.Resolve("PVs").value = 25
+        Raise(Label, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+        Label.ContextMenuStrip.Show(Label, Point.Empty)
+        Pump(200)
+        Percent.PerformClick()
+        Pump()
+        Assert.Equal("25", PV.Text)
+    End Sub
+
+    ' In auto the SP box is editable and the OP box read-only; each looks it.
+    Private Shared Sub AssertAutoColours(ByVal SP As TextBox, ByVal OP As TextBox)
+        Assert.Equal(SystemColors.Window, SP.BackColor)
+        Assert.Equal(SystemColors.Control, OP.BackColor)
+    End Sub
+
     <Fact>
     Public Sub FacePlateShowsAndTakesEntries()
         Dim Blk As New Block("PID")
@@ -29,6 +47,7 @@ Public Class FacePlateTests
         Assert.Equal("Set Point", View.ToolTip1.GetToolTip(View.lblSP))
         Assert.True(View.rd_Auto.Checked)
         Assert.True(View.txtOP.ReadOnly)
+        AssertAutoColours(View.txtSP, View.txtOP)
 
         EnterSetPoint(Blk, View.txtSP)
 
@@ -39,6 +58,7 @@ Public Class FacePlateTests
         Assert.Equal(30.0, Value(Blk, "OPman"))
         Assert.Equal(30.0, Value(Blk, "OP"))
         Assert.Equal(30.0, Value(Blk, "OPs"))
+        ShowPVInPercent(Blk, View.lblPV, View.mnuPercent, View.txtPV)
     End Sub
 
     <Fact>
@@ -50,6 +70,7 @@ Public Class FacePlateTests
         Assert.Equal("PIDIncr1", View.FindForm().Text)
         Assert.Equal("50", View.txtSP.Text)
         Assert.Equal(View.tbx_SPB.Width \ 4, View.tbx_SP.Width)
+        AssertAutoColours(View.txtSP, View.txtOP)
 
         EnterSetPoint(Blk, View.txtSP)
 
@@ -65,6 +86,7 @@ Public Class FacePlateTests
         Assert.Equal(0.0, Value(Blk, "AutoMan"))
         Assert.Equal(1.0, Value(Blk, "Cascade"))
         Assert.True(View.txtSP.ReadOnly)
+        ShowPVInPercent(Blk, View.lblPV, View.mnuPercent, View.txtPV)
     End Sub
 
     <Fact>
@@ -76,6 +98,7 @@ Public Class FacePlateTests
         Assert.Equal("PID1", View.FindForm().Text)
         Assert.Equal("50", View.txtSP.Text)
         Assert.True(View._OptMode_0.Checked)
+        AssertAutoColours(View.txtSP, View.txtOP)
 
         EnterSetPoint(Blk, View.txtSP)
 
@@ -87,6 +110,7 @@ Public Class FacePlateTests
         Blk.Resolve("Bumpless").value = "Yes"
         Pump()
         Assert.True(View.txtSP.ReadOnly)
+        ShowPVInPercent(Blk, View.lblPV, View.mnuPercent, View.txtPV)
     End Sub
 
     <Fact>
@@ -97,6 +121,7 @@ Public Class FacePlateTests
         Pump()
         Assert.Equal("PIDIncr1", View.FindForm().Text)
         Assert.Equal("50.0", View.txtOP.Text)
+        AssertAutoColours(View.txtSP, View.txtOP)
 
         EnterSetPoint(Blk, View.txtSP)
 
@@ -107,6 +132,7 @@ Public Class FacePlateTests
         View._OptMode_2.Checked = True
         Assert.Equal(1.0, Value(Blk, "Cascade"))
         Assert.True(View.txtSP.ReadOnly)
+        ShowPVInPercent(Blk, View.lblPV, View.mnuPercent, View.txtPV)
     End Sub
 
     <Fact>

@@ -17,15 +17,6 @@ Public Class TuneTests
         Next
     End Sub
 
-    ' Under Mono, taking an item out of a list raises SelectedIndexChanged, so at load the
-    ' controller types lose P and the rules lose IMC, with none chosen: choosing PID puts IMC back.
-    Private Shared Sub ChooseImc(ByVal View As AMPID.Tune, ByVal Type As String)
-        Choose(View.cmbControllerType, "PID")
-        Choose(View.cmbControllerType, "PID")
-        Choose(View.cmbTuningRule, "IMC")
-        Choose(View.cmbControllerType, Type)
-    End Sub
-
     Private Shared Function Shown(ByVal Box As TextBox) As Double
         Return CDbl(Box.Text)
     End Function
@@ -48,7 +39,6 @@ Public Class TuneTests
         Leave(View.txtTimeConstant, "10")
         Leave(View.txtDeadTime, "2")
         View.sstTune.SelectedIndex = 1
-        ChooseImc(View, "PI")
         Leave(View.txtIMCLambda, "4")
         View.cmdCalcParams.PerformClick()
         Assert.Equal(1.375, Shown(View.txtGain), 5)
@@ -103,7 +93,7 @@ Public Class TuneTests
         Leave(View.txtOpenLoopGain, "0.4")
         Leave(View.txtTimeConstant, "4")
         Leave(View.txtDeadTime, "2")
-        ChooseImc(View, "PID")
+        Choose(View.cmbControllerType, "PID")
         Leave(View.txtIMCLambda, "1")
         View.cmdCalcParams.PerformClick()
         Assert.Equal({2, 4, 1}, {Shown(View.txtGain), Shown(View.txtIntegralTime), Shown(View.txtDerivTime)}.Select(Function(x) Math.Round(x, 4)))
@@ -111,6 +101,8 @@ Public Class TuneTests
 
     <Fact>
     Public Sub RuleListsFollowTheChoices()
+        Assert.Equal({"IMC", "PI", "Tyreus-Luyben", "PI"}, {View.cmbTuningRule.Text, View.cmbControllerType.Text, View.cmbTuningRule2.Text, View.cmbControllerType2.Text})
+        Assert.Equal({"PI", "PID"}, View.cmbControllerType.Items.Cast(Of String))
         Choose(View.cmbControllerType, "PID")
         Choose(View.cmbTuningRule, "ISE")
         Assert.Contains("P", View.cmbControllerType.Items.Cast(Of String))
