@@ -6,6 +6,10 @@ Partial Public Class ConfigureIncr
 	
 	Private Sub cmbAlgorithm_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAlgorithm.SelectedIndexChanged
 		ControlContext.Algorithm.value = cmbAlgorithm.Text
+		' The vendor tab shows the frame of the algorithm's vendor, if any.
+		fraHoneywell.Visible = cmbAlgorithm.Text = "Honeywell"
+		fraFoxboro.Visible = cmbAlgorithm.Text = "Foxboro"
+		fraYokogawa.Visible = cmbAlgorithm.Text = "Yokogawa"
 	End Sub
 	
 	Private Sub cmbIntegralTimeUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbIntegralTimeUOM.SelectedIndexChanged

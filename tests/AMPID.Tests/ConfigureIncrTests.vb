@@ -42,11 +42,14 @@ Public Class ConfigureIncrTests
     End Sub
 
     <Fact>
-    Public Sub AVendorAlgorithmOpensTheVendorTab()
+    Public Sub AVendorAlgorithmOpensTheVendorTabOnItsFrame()
         Dim Blk As New Block("PIDIncr")
         Blk.Resolve("Algorithm").value = "Foxboro"
         Dim View = Open(Of AMPID.ConfigureIncr)(Blk, "Configure")
         Assert.Equal(4, View.SSTab1.SelectedIndex)
+        Assert.Equal({False, True, False}, {View.fraHoneywell.Visible, View.fraFoxboro.Visible, View.fraYokogawa.Visible})
+        Choose(View.cmbAlgorithm, "Honeywell")
+        Assert.Equal({True, False, False}, {View.fraHoneywell.Visible, View.fraFoxboro.Visible, View.fraYokogawa.Visible})
     End Sub
 
     <Fact>
