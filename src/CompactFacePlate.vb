@@ -110,9 +110,11 @@ Public Class CompactFacePlate
         Err.Clear()
 	UpdateForm()
     If Err.Number <> 0 Then
+        tmr1.Enabled = False
         DynamicsShared.VBUtils_class.ADMsgBox("Form update failed in: " & Err.Source & vbCrLf & Err.Description, MsgBoxStyle.OkOnly, "CompactFacePlate Error")
-        ' Pauses after the message before the next tick can run UpdateForm again.
+        ' Pauses after the message, the timer stopped, before the next tick can run UpdateForm again.
         Utils.Wait(2)
+        tmr1.Enabled = Not IsDisposed
     End If
 End Sub
 
@@ -344,9 +346,9 @@ Private Sub txtOP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As S
     End If
 
     ' In percent mode OP is written from the same converted hidden box that fed OPman, so both get
-    ' one value.
+    ' one value; text that is no number writes neither.
     If ControlContext.PercentOP.value Then
-        Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
+        If IsNumeric(txtOP.Text) Then Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
     Else
         Utils.UpdateValue(ControlContext.Resolve("OP"), txtOP)
     End If

@@ -128,8 +128,10 @@ Imports DynamicsShared
         Err().Clear()
         UpdateForm()
         If Err().Number <> 0 Then
+            tmr1.Enabled = False
             VBUtils_class.ADMsgBox("Form update failed in: " & Err().Source & vbCrLf & Err().Description, MsgBoxStyle.OkOnly, "CompactFacePlateIncr Error")
             Utils.Wait(2)
+            tmr1.Enabled = Not IsDisposed
         End If
     End Sub
 
@@ -292,6 +294,8 @@ Imports DynamicsShared
             End If
 
         Catch ex As Exception
+            ' The tick reports it.
+            Throw
         End Try
     End Sub
 
@@ -386,10 +390,10 @@ Imports DynamicsShared
             Utils.UpdateValue(ControlContext.Resolve("OPss"), txtOP)
         End If
         ' In percent mode, OP is written from the process-unit box filled above, not from the
-        ' percent text.
+        ' percent text, and only when that text is a number.
         If ControlContext.PercentOP.value Then
             'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-            Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
+            If IsNumeric(txtOP.Text) Then Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
         Else
             'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             Utils.UpdateValue(ControlContext.Resolve("OP"), txtOP)

@@ -175,8 +175,8 @@ Partial Public Class Configure
             InitForm()
         End If
         ' Runs on every 500 ms tick, before any control is refreshed from the model values below.
-        ControlContext.Updatevariables("Algorithm", "SPo", "Action", "Bias", "Gain", "IntegralTime", "DerivTime", "PVmin", "OPmax", "OPmin",
-                          "OPmax", "OPClipping", "PVClipping", "PVFiltering", "ARWindup", "Alpha", "Beta",
+        ControlContext.Updatevariables("Algorithm", "SPo", "Action", "Bias", "Gain", "IntegralTime", "DerivTime", "PVmin", "PVmax", "OPmin",
+                          "OPmax", "OPClipping", "PVClipping", "SPClipping", "PVFiltering", "PVFilter", "ARWindup", "Alpha", "Beta",
                           "Gamma", "Bumpless", "DBlow", "DBhi")
 
         'Display Algorithm

@@ -29,9 +29,8 @@ Partial Public Class ConfigureIncr
                 sValue = StrDup(cch, Chr(0))
                 lrc = DynamicsShared.VBConstants.RegQueryValueExString(lhKey, szValueName, 0&, lType, sValue, cch)
                 If lrc = DynamicsShared.VBConstants.ERROR_SUCCESS Then
-                    ' Cut to the length reported by the second call, dropping any unused part of
-                    ' the buffer.
-                    vValue = Microsoft.VisualBasic.Left(sValue, cch)
+                    ' Cut to the length reported by the second call, less its terminating null.
+                    vValue = Microsoft.VisualBasic.Left(sValue, cch - 1)
                 Else
                     vValue = ""
                 End If

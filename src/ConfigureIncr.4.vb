@@ -18,7 +18,7 @@ Partial Public Class ConfigureIncr
 		
         ' This comes before the reads below, which take their values from the variables named
         ' here.
-        Call ControlContext.Updatevariables("Algorithm", "SP", "OPMan", "Action", "Gain", "IntegralTime", "DerivTime", "PVmin", "PVMax", "OPmin", "OPmax", "OPClipping", "PVClipping", "SPClipping", "Alpha", "Beta", "Gamma", "PVTrack", "PVFilter", "DBlow", "DBhi", "Honeywell_Type", "Honeywell_K", "Honeywell_T1", "Honeywell_T2", "Honeywell_a", "Foxboro_Type", "Foxboro_P", "Foxboro_I", "Foxboro_D", "Foxboro_A", "Foxboro_b", "Foxboro_fr", "Foxboro_KD", "Yokogawa_Type", "Yokogawa_Kp", "Yokogawa_TI", "Yokogawa_TD", "Yokogawa_Ks", "Yokogawa_PB", "Yokogawa_SH", "Yokogawa_SL", "Yokogawa_MSH", "Yokogawa_MSL", "UsePVFilter")
+        Call ControlContext.Updatevariables("Algorithm", "SP", "OPMan", "Action", "Gain", "IntegralTime", "DerivTime", "PVmin", "PVMax", "OPmin", "OPmax", "OPClipping", "PVClipping", "SPClipping", "Alpha", "Beta", "Gamma", "PVTrack", "InitMaster", "PVFilter", "DBlow", "DBhi", "Honeywell_Type", "Honeywell_K", "Honeywell_T1", "Honeywell_T2", "Honeywell_a", "Foxboro_Type", "Foxboro_P", "Foxboro_I", "Foxboro_D", "Foxboro_A", "Foxboro_b", "Foxboro_fr", "Foxboro_KD", "Foxboro_mf", "Foxboro_mb", "Yokogawa_Type", "Yokogawa_Kp", "Yokogawa_TI", "Yokogawa_TD", "Yokogawa_Ks", "Yokogawa_PB", "Yokogawa_SH", "Yokogawa_SL", "Yokogawa_MSH", "Yokogawa_MSL", "UsePVFilter")
 
 		Dim algorithmValue As Object = ControlContext.Algorithm.value
 		' A focused combo is left alone so a refresh does not overwrite a choice the user is still

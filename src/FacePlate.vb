@@ -16,16 +16,18 @@ Public Class FacePlate
     Private Sub tmr1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tmr1.Tick
 
         ' Any error in UpdateForm is reported by a message box and followed by a 2 s wait. The
-        ' timer keeps running.
+        ' timer stops through both, so no other tick reports again meanwhile.
         On Error Resume Next
         Err.Clear()
         UpdateForm()
 
         If Err.Number Then
+            tmr1.Enabled = False
             DynamicsShared.VBUtils_class.ADMsgBox("Form update failed in: " & Err.Source & _
                 vbCrLf & Err.Description, _
                 MsgBoxStyle.OkOnly, "FacePlate Error")
             Utils.Wait(2)
+            tmr1.Enabled = Not IsDisposed
         End If
 
     End Sub
@@ -284,7 +286,7 @@ Public Class FacePlate
         End If
 
         If ControlContext.PercentOP.value Then
-            Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
+            If IsNumeric(txtOP.Text) Then Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
         Else
             Utils.UpdateValue(ControlContext.Resolve("OP"), txtOP)
         End If

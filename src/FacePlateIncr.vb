@@ -351,9 +351,9 @@ CleanUp:
             Utils.UpdateValue(ControlContext.Resolve("OPss"), txtOP)
         End If
         ' The edited value is also written straight to OP, using whichever box holds the
-        ' current-unit text.
+        ' current-unit text; percent text that is no number writes nothing.
         If ControlContext.PercentOP.value Then
-            Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
+            If IsNumeric(txtOP.Text) Then Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
         Else
             Utils.UpdateValue(ControlContext.Resolve("OP"), txtOP)
         End If

@@ -323,7 +323,7 @@ InitError:
                     Case "IMC"
                         Dim a As Object
                         ' For PID the dead-time factor of the minimum is 0.25 instead of 1.7, and
-                        ' lambda is added to the time constant in the gain formula below.
+                        ' lambda is added to the dead time in the gain formula below.
                         If IMCLambda < 0.2 * TimeConstant Or IMCLambda < 0.25 * DeadTime Then
                             a = Utils.ADMsgBox("lambda is less than the recommended minimum value of at least" & vbNewLine _
                                                & "0.2 x Time constant and 0.25 x Dead time" & vbNewLine _
@@ -343,7 +343,7 @@ InitError:
                                 End If
                             End If
                         End If
-                        params.Gain = (2 * TimeConstant + DeadTime) / (2 * OpenLoopGain * (IMCLambda + TimeConstant))
+                        params.Gain = (2 * TimeConstant + DeadTime) / (2 * OpenLoopGain * (IMCLambda + DeadTime))
                         params.IntegralTime = TimeConstant + DeadTime / 2
                         params.DerivTime = TimeConstant * DeadTime / (2 * TimeConstant + DeadTime)
                     Case "IAE"
@@ -414,7 +414,7 @@ InitError:
                 Select Case params.Alg
                     Case ControlAlg.Series
                         If DestType = ControlAlg.Parallel Then
-                            params.IntegralTime = params.IntegralTime * params.Gain
+                            params.IntegralTime = params.IntegralTime / params.Gain
                         End If
                         params.Alg = ControlAlg.Series
                     Case ControlAlg.Parallel
@@ -980,28 +980,28 @@ InitError:
 
         If optOpenLoop.Checked Then
             ControlContext.AutoMan.value = 1
-            ' The step is a percentage of the output span, read straight from the text box.
+            ' The step is a percentage of the output span, the last one the step box accepted.
             ' Worked: 5 percent of a 0 to 100 range is 5, added to or taken from the current
             ' manual output.
-            OPmanLast = CDbl(txtStepPercent.Text) * (OPmax - OPMin) / 100
+            OPmanLast = StepPercent * (OPmax - OPMin) / 100
             If cmbStepDir.Text = "up" Then
                 OPmanLast = ControlContext.OPman.value + OPmanLast
                 If OPmanLast > OPmax Then
                     a = Utils.ADMsgBox("The stepped value is larger than the maximum output." & vbNewLine & "Do you want to continue anyway ?", MsgBoxStyle.YesNo Or vbQuestion Or vbDefaultButton2, "Output at upper limit")
-                    If a = vbNo Then Exit Sub
+                    If a = vbNo Then RestoreSettings() : txtStatus.Text = "Ready to test" : Exit Sub
                 End If
                 ControlContext.OPman.value = OPmanLast
             Else
                 OPmanLast = ControlContext.OPman.value - OPmanLast
                 If OPmanLast < OPMin Then
                     a = Utils.ADMsgBox("The stepped value is less than the minimum output." & vbNewLine & "Do you want to continue anyway ?", MsgBoxStyle.YesNo Or vbQuestion Or vbDefaultButton2, "Output at lower limit")
-                    If a = vbNo Then Exit Sub
+                    If a = vbNo Then RestoreSettings() : txtStatus.Text = "Ready to test" : Exit Sub
                 End If
                 ControlContext.OPman.value = OPmanLast
             End If
         Else
-            ' The relay amplitude is passed as the percentage typed in the box.
-            ControlContext.h.value = CDbl(txtStepPercent2.Text)
+            ' The relay amplitude is passed as the last percentage the box accepted.
+            ControlContext.h.value = StepPercent2
             '2 = Closed loop ATV test
             ControlContext.AutoMan.value = 2
         End If

@@ -34,7 +34,8 @@ Namespace DynamicsShared
             Return ERROR_SUCCESS
         End Function
 
-        ''' <summary>Gives the value's type and its size: characters for a string, 4 for a DWORD.</summary>
+        ''' <summary>Gives the value's type and its size: characters with the terminating null for a
+        ''' string, 4 for a DWORD.</summary>
         Public Shared Function RegQueryValueExNULL(ByVal hKey As Integer, ByVal Name As String, ByVal Reserved As Integer, ByRef Type As Integer, ByVal Data As Integer, ByRef Size As Integer) As Integer
             Dim Value As Object = Nothing
             Dim rc As Integer = ReadValue(hKey, Name, Value)
@@ -42,7 +43,7 @@ Namespace DynamicsShared
             Select Case Keys(hKey).GetValueKind(Name)
                 Case RegistryValueKind.String
                     Type = REG_SZ
-                    Size = CStr(Value).Length
+                    Size = CStr(Value).Length + 1
                 Case RegistryValueKind.DWord
                     Type = REG_DWORD
                     Size = 4
@@ -56,7 +57,7 @@ Namespace DynamicsShared
             Dim Value As Object = Nothing
             Dim rc As Integer = ReadValue(hKey, Name, Value)
             If rc <> ERROR_SUCCESS Then Return rc
-            Data = CStr(Value)
+            Data = CStr(Value) & vbNullChar
             Size = Data.Length
             Return ERROR_SUCCESS
         End Function

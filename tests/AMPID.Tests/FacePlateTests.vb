@@ -16,6 +16,17 @@ Public Class FacePlateTests
         Assert.Equal(100.0, Value(Blk, "SPo"))
     End Sub
 
+    ' In percent an OP of 40 is 40 % of the range; text that is no number then leaves OP where the
+    ' block has since put it.
+    Private Shared Sub EnterOutputInPercent(ByVal Blk As Block, ByVal Box As TextBox)
+        Blk.Resolve("PercentOP").value = True
+        Enter(Box, "40")
+        Assert.Equal(40.0, Value(Blk, "OPman"))
+        Blk.Resolve("OP").value = 45
+        Leave(Box, "abc")
+        Assert.Equal(45.0, Value(Blk, "OP"))
+    End Sub
+
     ' Opens the PV label's menu as a right-click does, lets it paint and chooses Percent: the PV
     ' box then shows the block's PVs.
     Private Shared Sub ShowPVInPercent(ByVal Blk As Block, ByVal Label As Label, ByVal Percent As ToolStripMenuItem, ByVal PV As TextBox)
@@ -58,6 +69,7 @@ Public Class FacePlateTests
         Assert.Equal(30.0, Value(Blk, "OPman"))
         Assert.Equal(30.0, Value(Blk, "OP"))
         Assert.Equal(30.0, Value(Blk, "OPs"))
+        EnterOutputInPercent(Blk, View.txtOP)
         ShowPVInPercent(Blk, View.lblPV, View.mnuPercent, View.txtPV)
     End Sub
 
@@ -80,6 +92,7 @@ Public Class FacePlateTests
         Assert.Equal(30.0, Value(Blk, "OPman"))
         Assert.Equal(30.0, Value(Blk, "OPss"))
         Assert.Equal(30.0, Value(Blk, "OPs"))
+        EnterOutputInPercent(Blk, View.txtOP)
 
         Blk.Resolve("InitMaster").value = "Yes"
         View.rd_Cascade.Checked = True
@@ -107,6 +120,7 @@ Public Class FacePlateTests
         Enter(View.txtOP, "30")
         Assert.Equal(30.0, Value(Blk, "OP"))
         Assert.Equal(30.0, Value(Blk, "OPs"))
+        EnterOutputInPercent(Blk, View.txtOP)
         Blk.Resolve("Bumpless").value = "Yes"
         Pump()
         Assert.True(View.txtSP.ReadOnly)
@@ -129,10 +143,38 @@ Public Class FacePlateTests
         Enter(View.txtOP, "30")
         Assert.Equal(30.0, Value(Blk, "OPss"))
         Assert.Equal(30.0, Value(Blk, "OPs"))
+        EnterOutputInPercent(Blk, View.txtOP)
         View._OptMode_2.Checked = True
         Assert.Equal(1.0, Value(Blk, "Cascade"))
         Assert.True(View.txtSP.ReadOnly)
         ShowPVInPercent(Blk, View.lblPV, View.mnuPercent, View.txtPV)
+    End Sub
+
+    ' A block of the other model lacks variables that the view reads, so each update fails. The
+    ' view reports it with its timer stopped under the box; the test stops it there as well, so a
+    ' view that leaves it running shows no second box before the window closes.
+    Private Shared Sub ReportsAFailedUpdate(ByVal View As DynamicsShared.UserControlBase, ByVal Model As String, ByVal Timer As Timer, ByVal Title As String)
+        Dim Win As New Form
+        View.ControlContext = New Block(Model)
+        Win.Controls.Add(View)
+        Win.Show()
+        Dim Ticking As New List(Of Boolean)
+        Assert.Equal({Title}, Answering(Sub() Pump(1500), Sub()
+                                                             Ticking.Add(Timer.Enabled)
+                                                             Timer.Enabled = False
+                                                         End Sub))
+        Assert.Equal({False}, Ticking)
+        Win.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AFailedUpdateIsReportedWithTheTimerStopped()
+        Dim Plate As New AMPID.FacePlate
+        ReportsAFailedUpdate(Plate, "PIDIncr", Plate.tmr1, "FacePlate Error")
+        Dim Compact As New AMPID.CompactFacePlate
+        ReportsAFailedUpdate(Compact, "PIDIncr", Compact.tmr1, "CompactFacePlate Error")
+        Dim CompactIncr As New AMPID.CompactFacePlateIncr
+        ReportsAFailedUpdate(CompactIncr, "PID", CompactIncr.tmr1, "CompactFacePlateIncr Error")
     End Sub
 
     <Fact>

@@ -39,13 +39,15 @@ Public MustInherit Class Hosting
         Box.SelectedIndex = Box.Items.IndexOf(Item)
     End Sub
 
-    ' Runs Action, closing each message box it shows; returns the boxes' titles.
-    Protected Shared Function Answering(ByVal Action As Action) As List(Of String)
+    ' Runs Action, closing each message box it shows, after OnBox if given; returns the boxes'
+    ' titles.
+    Protected Shared Function Answering(ByVal Action As Action, Optional ByVal OnBox As Action = Nothing) As List(Of String)
         Dim Titles As New List(Of String)
         Dim Closer As New Timer With {.Interval = 50}
         AddHandler Closer.Tick, Sub()
                                     For Each Box In Application.OpenForms.Cast(Of Form).Where(Function(Win) Win.Modal).ToArray()
                                         Titles.Add(Box.Text)
+                                        If OnBox IsNot Nothing Then OnBox()
                                         Box.Close()
                                     Next
                                 End Sub

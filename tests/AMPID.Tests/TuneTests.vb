@@ -23,6 +23,7 @@ Public Class TuneTests
 
     <Fact>
     Public Sub StepTestGivesTheProcessModelAndCalculateTunesTheController()
+        Leave(View.txtStepPercent, "")
         View.cmdStartTest.PerformClick()
         Assert.Equal(1.0, Blk.Resolve("AutoMan").value)
         Assert.Equal(55.0, Blk.Resolve("OPman").value)
@@ -78,7 +79,7 @@ Public Class TuneTests
     End Sub
 
     <Fact>
-    Public Sub PidTuningIsConvertedToTheControllersAlgorithm()
+    Public Sub TuningIsConvertedToTheControllersAlgorithm()
         View.optClosedLoop.Checked = True
         Leave(View.txtUltimateGain, "3.4")
         Leave(View.txtUltimatePeriod, "8")
@@ -96,7 +97,13 @@ Public Class TuneTests
         Choose(View.cmbControllerType, "PID")
         Leave(View.txtIMCLambda, "1")
         View.cmdCalcParams.PerformClick()
-        Assert.Equal({2, 4, 1}, {Shown(View.txtGain), Shown(View.txtIntegralTime), Shown(View.txtDerivTime)}.Select(Function(x) Math.Round(x, 4)))
+        Assert.Equal({3.3333, 4, 1}, {Shown(View.txtGain), Shown(View.txtIntegralTime), Shown(View.txtDerivTime)}.Select(Function(x) Math.Round(x, 4)))
+
+        Blk.Resolve("Algorithm").value = "Parallel"
+        Choose(View.cmbTuningRule, "Ziegler-Nichols")
+        Choose(View.cmbControllerType, "PI")
+        View.cmdCalcParams.PerformClick()
+        Assert.Equal({4.5, 1.48}, {Shown(View.txtGain), Shown(View.txtIntegralTime)}.Select(Function(x) Math.Round(x, 4)))
     End Sub
 
     <Fact>
