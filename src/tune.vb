@@ -988,14 +988,14 @@ InitError:
                 OPmanLast = ControlContext.OPman.value + OPmanLast
                 If OPmanLast > OPmax Then
                     a = Utils.ADMsgBox("The stepped value is larger than the maximum output." & vbNewLine & "Do you want to continue anyway ?", MsgBoxStyle.YesNo Or vbQuestion Or vbDefaultButton2, "Output at upper limit")
-                    If a = vbNo Then RestoreSettings() : txtStatus.Text = "Ready to test" : Exit Sub
+                    If a = vbNo Then cmdCancelTest_Click(cmdCancelTest, New System.EventArgs()) : Exit Sub
                 End If
                 ControlContext.OPman.value = OPmanLast
             Else
                 OPmanLast = ControlContext.OPman.value - OPmanLast
                 If OPmanLast < OPMin Then
                     a = Utils.ADMsgBox("The stepped value is less than the minimum output." & vbNewLine & "Do you want to continue anyway ?", MsgBoxStyle.YesNo Or vbQuestion Or vbDefaultButton2, "Output at lower limit")
-                    If a = vbNo Then RestoreSettings() : txtStatus.Text = "Ready to test" : Exit Sub
+                    If a = vbNo Then cmdCancelTest_Click(cmdCancelTest, New System.EventArgs()) : Exit Sub
                 End If
                 ControlContext.OPman.value = OPmanLast
             End If
