@@ -238,13 +238,10 @@ Imports DynamicsShared
                 Me.ToolTip1.SetToolTip(Me.lblSP, "Set Point")
             End If
             PVsc = ControlContext.PV.value("CurrentUnits")
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.PVs.value. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             PVscRes = ControlContext.PVs.value("CurrentUnits")
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.PercentPV.value. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             If ControlContext.PercentPV.value Then txtPV.Text = VBUtils_class.FormatAsString(PVscRes, "###0.##") Else txtPV.Text = VBUtils_class.FormatAsString(PVsc, "#########0.0###")
 
             'display the correct units for pv's units
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.PercentPV.value. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             If ControlContext.PercentPV.value Then
                 sUnits = "%"
             Else
@@ -259,7 +256,6 @@ Imports DynamicsShared
 
             OPsc = ControlContext.OP.value("CurrentUnits")
             OPscRes = ControlContext.OPs.value
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.PercentOP.value. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             If ControlContext.PercentOP.value Then
                 sVal = VBUtils_class.FormatAsString(OPscRes, "###0.##")
             Else
@@ -280,7 +276,6 @@ Imports DynamicsShared
             End If
 
             'display the correct units for OP's units
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.PercentOP.value. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             If ControlContext.PercentOP.value Then
                 sUnits = "%"
             Else
@@ -311,7 +306,6 @@ Imports DynamicsShared
         Dim ST As String
         PVscl = ControlContext.PVmin.value
         PVsch = ControlContext.PVmax.value
-        'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.PercentSP.value. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         If ControlContext.PercentSP.value Then
             SPscl = ControlContext.PVmin.value("CurrentUnits")
             SPsch = ControlContext.PVmax.value("CurrentUnits")
@@ -323,24 +317,20 @@ Imports DynamicsShared
                 txtSPPU.Text = SPscl + txtSP.Text * (SPsch - SPscl) / 100
                 ControlContext.Updatevariables()
                 ST = txtSPPU.Text
-                'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                 Utils.UpdateValue(ControlContext.Resolve("SPo"), txtSPPU)
                 ' The saved text is put back so the SP write gets the same entry as SPo, whatever
                 ' the first UpdateValue left in the box.
                 txtSPPU.Text = ST
-                'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                 Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPPU)
             End If
         Else
             ControlContext.Updatevariables()
             ST = txtSP.Text
 
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             Utils.UpdateValue(ControlContext.Resolve("SPo"), txtSP)
             ' Same restore as the percent branch, so SP and SPo receive identical text.
             txtSP.Text = ST
 
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             Utils.UpdateValue(ControlContext.Resolve("SP"), txtSP)
         End If
         SPsc2 = ControlContext.SPo.value
@@ -349,7 +339,6 @@ Imports DynamicsShared
         ' SPs.Lower and SPs.Upper.
         If PVsch - PVscl > 0.000001 Then
             SPsc = 100.0# * (SPsc2 - PVscl) / (PVsch - PVscl)
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.SPs.value. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             If SPsc > ControlContext.SPs.Upper Then ControlContext.SPs.value = ControlContext.SPs.Upper Else If SPsc < ControlContext.SPs.Lower Then ControlContext.SPs.value = ControlContext.SPs.Lower Else ControlContext.SPs.value = SPsc
         End If
     End Sub
@@ -363,7 +352,6 @@ Imports DynamicsShared
         Dim OPsc2 As Double
         Dim OPscp As Double
         Dim OPscpl As Double
-        'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.PercentOP.value. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         Dim ST As String
         If ControlContext.PercentOP.value Then
             OPscl = ControlContext.OPmin.value("CurrentUnits")
@@ -374,28 +362,22 @@ Imports DynamicsShared
                 txtOPPU.Text = OPscl + txtOP.Text * (OPsch - OPscl) / 100
                 ControlContext.Updatevariables()
                 ST = txtOPPU.Text
-                'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                 Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPPU)
                 txtOPPU.Text = ST
-                'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                 Utils.UpdateValue(ControlContext.Resolve("OPss"), txtOPPU)
             End If
         Else
             ControlContext.Updatevariables()
             ST = txtOP.Text
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOP)
             txtOP.Text = ST
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             Utils.UpdateValue(ControlContext.Resolve("OPss"), txtOP)
         End If
         ' In percent mode, OP is written from the process-unit box filled above, not from the
         ' percent text, and only when that text is a number.
         If ControlContext.PercentOP.value Then
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             If IsNumeric(txtOP.Text) Then Utils.UpdateValue(ControlContext.Resolve("OP"), txtOPPU)
         Else
-            'UPGRADE_WARNING: Couldn't resolve default property of object ControlContext.Resolve. Click for more: 'ms-help://MS.VSCC.v60/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             Utils.UpdateValue(ControlContext.Resolve("OP"), txtOP)
         End If
         OPsc2 = ControlContext.OPman.value

@@ -3,10 +3,6 @@ Option Explicit On
 
 Partial Public Class ConfigureIncr
 	Inherits DynamicsShared.UserControlBase
-#Region "Variable Declaration Section"
-#End Region
-#Region "Windows Form Designer generated code "
-#End Region
 	''' <summary>
 	''' This handles LostFocus, not Leave, despite the "_Leave" name. Both commit paths call
 	''' UpdateValue, so pressing Enter and then tabbing away writes the same value twice.

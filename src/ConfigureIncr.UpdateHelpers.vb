@@ -4,9 +4,6 @@ Option Explicit On
 Imports System.Windows.Forms
 Imports DynamicsShared.UserControlBase
 Imports DynamicsShared.VBUtils_class
-Imports DynamicsShared.ApplicationModule
-Imports DynamicsShared.Modelica_class
-Imports DynamicsShared.Numeric_class
 
 'This file is compiled as part of the ConfigureIncr class.
 'The code in this file defines part of ConfigureIncr class.

@@ -1,5 +1,3 @@
-#Region "Imports Statements"
-#End Region
 
 <System.Runtime.InteropServices.ProgId("AMPID38_0.FacePlate")> _
 Public Class FacePlate
