@@ -289,7 +289,7 @@ Private Sub UpdateForm()
 
 End Sub
 
-Private Sub txtSP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
+Private Sub txtSP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
     Dim TempValue1, TempValue2, TempValue3, TempValue4, TempValue5, TempValue6 As Double
     ' First, verify that the SP is within the range of the block's
     ' parameters, and if not, then reset the textbox to the limit
@@ -330,7 +330,7 @@ Private Sub txtSP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As S
     End If
 End Sub
 
-Private Sub txtOP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
+Private Sub txtOP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
     'Get values from the OP textbox
     Dim TempValue1, TempValue2, TempValue3, TempValue4, TempValue5 As Double
 
@@ -449,13 +449,13 @@ End Sub
 Private Sub txtSP_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSP.KeyPress
     ' Enter commits the value exactly as leaving the box does.
     If e.KeyChar = Chr(13) Then
-        txtSP_Leave(sender, New System.EventArgs())
+        txtSP_LostFocus(sender, New System.EventArgs())
     End If
 End Sub
 
 Private Sub txtOP_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOP.KeyPress
     If e.KeyChar = Chr(13) Then
-        txtOP_Leave(sender, New System.EventArgs())
+        txtOP_LostFocus(sender, New System.EventArgs())
     End If
 End Sub
 

@@ -295,7 +295,7 @@ Imports DynamicsShared
     End Sub
 
 
-    Private Sub txtSP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
+    Private Sub txtSP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
         Dim PVscl As Double
         Dim PVsch As Double
         Dim SPsc As Double
@@ -344,7 +344,7 @@ Imports DynamicsShared
     End Sub
 
 
-    Private Sub txtOP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
+    Private Sub txtOP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
         Dim OPscl As Double
         Dim OPsch As Double
         Dim OPsc As Double
@@ -450,13 +450,13 @@ L2:
     Private Sub txtSP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSP.KeyPress
         ' Enter commits like leaving the box. Leaving it afterwards runs the same commit again.
         If e.KeyChar = ChrW(Keys.Return) Then
-            txtSP_Leave(sender, New System.EventArgs)
+            txtSP_LostFocus(sender, New System.EventArgs)
         End If
     End Sub
 
     Private Sub txtOP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOP.KeyPress
         If e.KeyChar = ChrW(Keys.Return) Then
-            txtOP_Leave(sender, New System.EventArgs)
+            txtOP_LostFocus(sender, New System.EventArgs)
         End If
 
     End Sub

@@ -230,7 +230,7 @@ Partial Public Class Configure
         Utils.UpdateChk(ControlContext.Resolve("Bumpless"), chkBumpless)
     End Sub
 
-    Private Sub txtSPo_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSPo.LostFocus
+    Private Sub txtSPo_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSPo.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("SPo"), txtSPo)
     End Sub
 
@@ -242,7 +242,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtBias_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtBias.LostFocus
+    Private Sub txtBias_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtBias.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Bias"), txtBias)
     End Sub
 
@@ -252,7 +252,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtGain_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGain.LostFocus
+    Private Sub txtGain_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGain.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Gain"), txtGain)
     End Sub
 
@@ -262,7 +262,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtIntegralTime_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIntegralTime.LostFocus
+    Private Sub txtIntegralTime_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIntegralTime.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("IntegralTime"), txtIntegralTime)
     End Sub
 
@@ -272,7 +272,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtDerivTime_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDerivTime.LostFocus
+    Private Sub txtDerivTime_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDerivTime.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("DerivTime"), txtDerivTime)
     End Sub
 
@@ -282,7 +282,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtPVmin_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVmin.LostFocus
+    Private Sub txtPVmin_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVmin.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("PVmin"), txtPVmin)
     End Sub
 
@@ -292,7 +292,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtPVmax_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVmax.LostFocus
+    Private Sub txtPVmax_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVmax.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("PVmax"), txtPVmax)
     End Sub
 
@@ -302,7 +302,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtOPmin_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPmin.LostFocus
+    Private Sub txtOPmin_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPmin.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("OPmin"), txtOPmin)
     End Sub
 
@@ -312,7 +312,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtOPmax_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPmax.LostFocus
+    Private Sub txtOPmax_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPmax.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("OPmax"), txtOPmax)
     End Sub
 
@@ -322,7 +322,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtAlpha_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAlpha.LostFocus
+    Private Sub txtAlpha_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAlpha.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Alpha"), txtAlpha)
     End Sub
 
@@ -332,7 +332,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtBeta_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtBeta.LostFocus
+    Private Sub txtBeta_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtBeta.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("beta"), txtBeta)
     End Sub
 
@@ -342,7 +342,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtGamma_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGamma.LostFocus
+    Private Sub txtGamma_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGamma.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Gamma"), txtGamma)
     End Sub
 
@@ -353,7 +353,7 @@ Partial Public Class Configure
     End Sub
 
 
-    Private Sub txtDBlow_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDBlow.LostFocus
+    Private Sub txtDBlow_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDBlow.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("DBlow"), txtDBlow)
     End Sub
 
@@ -363,7 +363,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtDBhi_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDBhi.LostFocus
+    Private Sub txtDBhi_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDBhi.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("DBhi"), txtDBhi)
     End Sub
 
@@ -373,7 +373,7 @@ Partial Public Class Configure
         End If
     End Sub
 
-    Private Sub txtPVFilter_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVFilter.LostFocus
+    Private Sub txtPVFilter_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVFilter.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("PVFilter"), txtPVFilter)
     End Sub
 

@@ -2,11 +2,11 @@ Partial Public Class ConfigureIncr
     Inherits DynamicsShared.UserControlBase
 
     ''' <summary>
-    ''' Despite the _Leave name, this is bound to LostFocus, not Leave. LostFocus is also raised
+    ''' This is bound to LostFocus, not Leave. LostFocus is also raised
     ''' when the whole window loses focus, so switching away from the application still writes the
     ''' value.
     ''' </summary>
-    Private Sub txtGamma_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGamma.LostFocus
+    Private Sub txtGamma_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGamma.LostFocus
         ' The model parameter is chosen by this key string, not by the text box name. Renaming the
         ' box changes nothing, but the string must match the name the model resolves.
         Utils.UpdateValue(ControlContext.Resolve("Gamma"), txtGamma)
@@ -28,7 +28,7 @@ Partial Public Class ConfigureIncr
     ''' DBlow and DBhi are written separately, each on its own event. This panel never compares the
     ''' two, so whatever pair the user enters reaches the model one value at a time.
     ''' </summary>
-    Private Sub txtDBlow_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDBlow.LostFocus
+    Private Sub txtDBlow_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDBlow.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("DBlow"), txtDBlow)
     End Sub
 
@@ -38,7 +38,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtDBhi_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDBhi.LostFocus
+    Private Sub txtDBhi_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDBhi.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("DBhi"), txtDBhi)
     End Sub
 
@@ -48,7 +48,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtPVFilter_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVFilter.LostFocus
+    Private Sub txtPVFilter_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVFilter.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("PVFilter"), txtPVFilter)
     End Sub
 
@@ -62,7 +62,7 @@ Partial Public Class ConfigureIncr
     ''' This box's name and its key differ (txtaH writes "Honeywell_a"). Keep the LostFocus and
     ''' KeyPress keys identical, or Enter and focus loss will write different parameters.
     ''' </summary>
-    Private Sub txtaH_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtaH.LostFocus
+    Private Sub txtaH_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtaH.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Honeywell_a"), txtaH)
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class ConfigureIncr
     ''' The Foxboro and Yokogawa handlers below follow the same pattern. Each pair must use one key,
     ''' and each box appears in both Handles clauses.
     ''' </summary>
-    Private Sub txtAF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAF.LostFocus
+    Private Sub txtAF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAF.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Foxboro_A"), txtAF)
     End Sub
 
@@ -86,7 +86,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtKDF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKDF.LostFocus
+    Private Sub txtKDF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKDF.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Foxboro_KD"), txtKDF)
     End Sub
 
@@ -96,7 +96,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtfrF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtfrF.LostFocus
+    Private Sub txtfrF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtfrF.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Foxboro_fr"), txtfrF)
     End Sub
 
@@ -106,7 +106,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtbF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtbF.LostFocus
+    Private Sub txtbF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtbF.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Foxboro_b"), txtbF)
     End Sub
 
@@ -116,7 +116,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtmfF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtmfF.LostFocus
+    Private Sub txtmfF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtmfF.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Foxboro_mf"), txtmfF)
     End Sub
 
@@ -126,7 +126,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtmbF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtmbF.LostFocus
+    Private Sub txtmbF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtmbF.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Foxboro_mb"), txtmbF)
     End Sub
 
@@ -136,7 +136,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtSHY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSHY.LostFocus
+    Private Sub txtSHY_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSHY.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Yokogawa_SH"), txtSHY)
     End Sub
 
@@ -146,7 +146,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtSLY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSLY.LostFocus
+    Private Sub txtSLY_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSLY.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Yokogawa_SL"), txtSLY)
     End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtMSHY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMSHY.LostFocus
+    Private Sub txtMSHY_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMSHY.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Yokogawa_MSH"), txtMSHY)
     End Sub
 
@@ -166,7 +166,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtMSLY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMSLY.LostFocus
+    Private Sub txtMSLY_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMSLY.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Yokogawa_MSL"), txtMSLY)
     End Sub
 
@@ -176,7 +176,7 @@ Partial Public Class ConfigureIncr
         End If
     End Sub
 
-    Private Sub txtKsY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKsY.LostFocus
+    Private Sub txtKsY_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKsY.LostFocus
         Utils.UpdateValue(ControlContext.Resolve("Yokogawa_Ks"), txtKsY)
     End Sub
 

@@ -4,10 +4,10 @@ Option Explicit On
 Partial Public Class ConfigureIncr
 	Inherits DynamicsShared.UserControlBase
 	''' <summary>
-	''' This handles LostFocus, not Leave, despite the "_Leave" name. Both commit paths call
+	''' This handles LostFocus, not Leave. Both commit paths call
 	''' UpdateValue, so pressing Enter and then tabbing away writes the same value twice.
 	''' </summary>
-	Private Sub txtPF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPF.LostFocus
+	Private Sub txtPF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPF.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Foxboro_P"), txtPF)
 	End Sub
 	''' <summary>
@@ -24,7 +24,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Foxboro_P"), txtPF)
 		End If
 	End Sub
-	Private Sub txtGain_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGain.LostFocus
+	Private Sub txtGain_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGain.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Gain"), txtGain)
 	End Sub
 	Private Sub txtGain_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGain.KeyPress
@@ -32,7 +32,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Gain"), txtGain)
 		End If
 	End Sub
-	Private Sub txtKH_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKH.LostFocus
+	Private Sub txtKH_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKH.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Honeywell_K"), txtKH)
 	End Sub
 	Private Sub txtKH_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtKH.KeyPress
@@ -40,7 +40,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Honeywell_K"), txtKH)
 		End If
 	End Sub
-	Private Sub txtOPMan_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPMan.LostFocus
+	Private Sub txtOPMan_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPMan.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPMan)
 	End Sub
 	Private Sub txtOPMan_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOPMan.KeyPress
@@ -48,7 +48,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPMan)
 		End If
 	End Sub
-	Private Sub txtOPManV_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPManV.LostFocus
+	Private Sub txtOPManV_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPManV.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPManV)
 	End Sub
 	Private Sub txtOPManV_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOPManV.KeyPress
@@ -56,7 +56,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("OPman"), txtOPManV)
 		End If
 	End Sub
-	Private Sub txtSPo_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSPo.LostFocus
+	Private Sub txtSPo_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSPo.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPo)
 	End Sub
 	Private Sub txtSPo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSPo.KeyPress
@@ -64,7 +64,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPo)
 		End If
 	End Sub
-	Private Sub txtSPoV_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSPoV.LostFocus
+	Private Sub txtSPoV_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSPoV.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPoV)
 	End Sub
 	Private Sub txtSPoV_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSPoV.KeyPress
@@ -72,7 +72,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPoV)
 		End If
 	End Sub
-	Private Sub txtKY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKY.LostFocus
+	Private Sub txtKY_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtKY.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Yokogawa_Kp"), txtKY)
 	End Sub
 	Private Sub txtKY_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtKY.KeyPress
@@ -84,7 +84,7 @@ Partial Public Class ConfigureIncr
 	''' IntegralTime and DerivTime use unprefixed names, unlike the vendor-prefixed tuning values
 	''' around them.
 	''' </summary>
-	Private Sub txtIntegralTime_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIntegralTime.LostFocus
+	Private Sub txtIntegralTime_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIntegralTime.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("IntegralTime"), txtIntegralTime)
 	End Sub
 	Private Sub txtIntegralTime_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIntegralTime.KeyPress
@@ -92,7 +92,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("IntegralTime"), txtIntegralTime)
 		End If
 	End Sub
-	Private Sub txtT1H_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtT1H.LostFocus
+	Private Sub txtT1H_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtT1H.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Honeywell_T1"), txtT1H)
 	End Sub
 	Private Sub txtT1H_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtT1H.KeyPress
@@ -100,7 +100,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Honeywell_T1"), txtT1H)
 		End If
 	End Sub
-	Private Sub txtIF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIF.LostFocus
+	Private Sub txtIF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIF.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Foxboro_I"), txtIF)
 	End Sub
 	Private Sub txtIF_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIF.KeyPress
@@ -108,7 +108,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Foxboro_I"), txtIF)
 		End If
 	End Sub
-	Private Sub txtTiY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTiY.LostFocus
+	Private Sub txtTiY_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTiY.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Yokogawa_Ti"), txtTiY)
 	End Sub
 	Private Sub txtTiY_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTiY.KeyPress
@@ -116,7 +116,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Yokogawa_Ti"), txtTiY)
 		End If
 	End Sub
-	Private Sub txtDerivTime_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDerivTime.LostFocus
+	Private Sub txtDerivTime_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDerivTime.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("DerivTime"), txtDerivTime)
 	End Sub
 	Private Sub txtDerivTime_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDerivTime.KeyPress
@@ -124,7 +124,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("DerivTime"), txtDerivTime)
 		End If
 	End Sub
-	Private Sub txtT2H_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtT2H.LostFocus
+	Private Sub txtT2H_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtT2H.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Honeywell_T2"), txtT2H)
 	End Sub
 	Private Sub txtT2H_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtT2H.KeyPress
@@ -132,7 +132,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Honeywell_T2"), txtT2H)
 		End If
 	End Sub
-	Private Sub txtDF_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDF.LostFocus
+	Private Sub txtDF_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDF.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Foxboro_D"), txtDF)
 	End Sub
 	Private Sub txtDF_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDF.KeyPress
@@ -140,7 +140,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Foxboro_D"), txtDF)
 		End If
 	End Sub
-	Private Sub txtTdY_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTdY.LostFocus
+	Private Sub txtTdY_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTdY.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Yokogawa_Td"), txtTdY)
 	End Sub
 	Private Sub txtTdY_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTdY.KeyPress
@@ -152,7 +152,7 @@ Partial Public Class ConfigureIncr
 	''' PVmin and PVmax are committed separately, each when its own box is committed. Between the
 	''' two edits, the model holds the new value of one limit alongside the old value of the other.
 	''' </summary>
-	Private Sub txtPVmin_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVmin.LostFocus
+	Private Sub txtPVmin_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVmin.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("PVmin"), txtPVmin)
 	End Sub
 	Private Sub txtPVmin_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPVmin.KeyPress
@@ -160,7 +160,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("PVmin"), txtPVmin)
 		End If
 	End Sub
-	Private Sub txtPVmax_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVmax.LostFocus
+	Private Sub txtPVmax_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPVmax.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("PVmax"), txtPVmax)
 	End Sub
 	Private Sub txtPVmax_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPVmax.KeyPress
@@ -172,7 +172,7 @@ Partial Public Class ConfigureIncr
 	''' OPmin and OPmax follow the same rule: each limit is written on its own, with no comparison
 	''' made here.
 	''' </summary>
-	Private Sub txtOPmin_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPmin.LostFocus
+	Private Sub txtOPmin_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPmin.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("OPmin"), txtOPmin)
 	End Sub
 	Private Sub txtOPmin_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOPmin.KeyPress
@@ -180,7 +180,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("OPmin"), txtOPmin)
 		End If
 	End Sub
-	Private Sub txtOPmax_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPmax.LostFocus
+	Private Sub txtOPmax_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOPmax.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("OPmax"), txtOPmax)
 	End Sub
 	Private Sub txtOPmax_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOPmax.KeyPress
@@ -188,7 +188,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("OPmax"), txtOPmax)
 		End If
 	End Sub
-	Private Sub txtAlpha_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAlpha.LostFocus
+	Private Sub txtAlpha_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAlpha.LostFocus
 		Call Utils.UpdateValue(ControlContext.Resolve("Alpha"), txtAlpha)
 	End Sub
 	Private Sub txtAlpha_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAlpha.KeyPress
@@ -196,7 +196,7 @@ Partial Public Class ConfigureIncr
 			Call Utils.UpdateValue(ControlContext.Resolve("Alpha"), txtAlpha)
 		End If
 	End Sub
-	Private Sub txtBeta_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtBeta.LostFocus
+	Private Sub txtBeta_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtBeta.LostFocus
 		' The model name is passed in lowercase, unlike "Alpha". Keep the string exactly as
 		' written in both beta handlers, since it is what Resolve looks up.
 		Call Utils.UpdateValue(ControlContext.Resolve("beta"), txtBeta)

@@ -215,7 +215,7 @@ Public Class FacePlate
 
     End Sub
 
-    Private Sub txtSP_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
+    Private Sub txtSP_LostFocus(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
 
         Dim Max As Double
         Dim Min As Double
@@ -265,7 +265,7 @@ Public Class FacePlate
 
     End Sub
 
-    Private Sub txtOP_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
+    Private Sub txtOP_LostFocus(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
 
         Dim OP As Double
         Dim MaxOPInd As Double
@@ -305,7 +305,7 @@ Public Class FacePlate
         ' Enter commits without leaving the box. Leaving it later commits the same text again
         ' through LostFocus.
         If e.KeyChar = Chr(13) Then
-            txtSP_Leave(sender, New System.EventArgs())
+            txtSP_LostFocus(sender, New System.EventArgs())
         End If
 
     End Sub
@@ -313,7 +313,7 @@ Public Class FacePlate
     Private Sub txtOP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOP.KeyPress
 
         If e.KeyChar = Chr(13) Then
-            txtOP_Leave(sender, New System.EventArgs())
+            txtOP_LostFocus(sender, New System.EventArgs())
         End If
 
     End Sub

@@ -260,7 +260,7 @@ CleanUp:
         End If
     End Sub
 
-    Private Sub txtSP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
+    Private Sub txtSP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
         Dim PVmin As Double
         Dim PVmax As Double
         Dim PVminPU As Double
@@ -319,7 +319,7 @@ CleanUp:
         tmr1.Enabled = True
     End Sub
 
-    Private Sub txtOP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
+    Private Sub txtOP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
         Dim OPminPU As Double
         Dim OPmin As Double
         Dim OPmax As Double
@@ -373,13 +373,13 @@ CleanUp:
         ' Enter commits the entry the same way as leaving the box does. Losing focus later runs
         ' the same write again.
         If e.KeyChar = ChrW(13) Then
-            Call txtSP_Leave(sender, New EventArgs)
+            Call txtSP_LostFocus(sender, New EventArgs)
         End If
     End Sub
 
     Private Sub txtOP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOP.KeyPress
         If e.KeyChar = ChrW(13) Then
-            Call txtOP_Leave(sender, New System.EventArgs)
+            Call txtOP_LostFocus(sender, New System.EventArgs)
         End If
     End Sub
 

@@ -676,7 +676,7 @@ InitError:
         End If
     End Sub
 
-    Private Sub txtIMCLambda_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIMCLambda.LostFocus
+    Private Sub txtIMCLambda_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIMCLambda.LostFocus
         If Not IsInit Then Exit Sub
         Dim Result As Single
 
@@ -699,7 +699,7 @@ InitError:
 
     End Sub
 
-    Private Sub txtOpenLoopGain_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOpenLoopGain.LostFocus
+    Private Sub txtOpenLoopGain_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOpenLoopGain.LostFocus
         If Not IsInit Then Exit Sub
         Dim Result As Single
 
@@ -720,7 +720,7 @@ InitError:
 
     End Sub
 
-    Private Sub txtStepPercent_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtStepPercent.LostFocus
+    Private Sub txtStepPercent_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtStepPercent.LostFocus
         If Not IsInit Then Exit Sub
         Dim Result As Single
 
@@ -738,7 +738,7 @@ InitError:
 
     End Sub
 
-    Private Sub txtStepPercent2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtStepPercent2.LostFocus
+    Private Sub txtStepPercent2_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtStepPercent2.LostFocus
         If Not IsInit Then Exit Sub
         Dim Result As Single
 
@@ -754,7 +754,7 @@ InitError:
         End If
     End Sub
 
-    Private Sub txtTimeConstant_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTimeConstant.LostFocus
+    Private Sub txtTimeConstant_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTimeConstant.LostFocus
         If Not IsInit Then Exit Sub
         Dim Result As Single
         Result = -1
@@ -775,7 +775,7 @@ InitError:
 
     End Sub
 
-    Private Sub txtDeadTime_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDeadTime.LostFocus
+    Private Sub txtDeadTime_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDeadTime.LostFocus
         If Not IsInit Then Exit Sub
         Dim Result As Single
         Result = -1
@@ -1026,7 +1026,7 @@ InitError:
         End If
     End Sub
 
-    Private Sub txtUltimateGain_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtUltimateGain.LostFocus
+    Private Sub txtUltimateGain_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtUltimateGain.LostFocus
         If Not IsInit Then Exit Sub
         Dim Result As Single
 
@@ -1045,7 +1045,7 @@ InitError:
 
     End Sub
 
-    Private Sub txtUltimatePeriod_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtUltimatePeriod.LostFocus
+    Private Sub txtUltimatePeriod_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtUltimatePeriod.LostFocus
         If Not IsInit Then Exit Sub
         Dim Result As Single
 
@@ -1120,28 +1120,28 @@ InitError:
         If IsInit = False Then Exit Sub   'Can sometimes get into problems with these kinda functions before form is initialized completely
         Dim KeyAscii As Short = CShort(Asc(eventArgs.KeyChar))
         On Error GoTo LocalErr
-        ' Enter commits the active box by running its Leave handler without moving focus. Enter is
+        ' Enter commits the active box by running its LostFocus handler without moving focus. Enter is
         ' swallowed in every control, including the ultimate gain and period boxes, which have no
         ' entry in this list. Other keys pass through unchanged.
         If KeyAscii = 13 Then
             Select Case Me.ActiveControl.Name
                 Case "txtOpenLoopGain"
-                    txtOpenLoopGain_Leave(txtOpenLoopGain, New System.EventArgs())
+                    txtOpenLoopGain_LostFocus(txtOpenLoopGain, New System.EventArgs())
                     KeyAscii = 0
                 Case "txtTimeConstant"
-                    txtTimeConstant_Leave(txtTimeConstant, New System.EventArgs())
+                    txtTimeConstant_LostFocus(txtTimeConstant, New System.EventArgs())
                     KeyAscii = 0
                 Case "txtDeadTime"
-                    txtDeadTime_Leave(txtDeadTime, New System.EventArgs())
+                    txtDeadTime_LostFocus(txtDeadTime, New System.EventArgs())
                     KeyAscii = 0
                 Case "txtIMCLambda"
-                    txtIMCLambda_Leave(txtIMCLambda, New System.EventArgs())
+                    txtIMCLambda_LostFocus(txtIMCLambda, New System.EventArgs())
                     KeyAscii = 0
                 Case "txtStepPercent"
-                    txtStepPercent_Leave(txtStepPercent, New System.EventArgs())
+                    txtStepPercent_LostFocus(txtStepPercent, New System.EventArgs())
                     KeyAscii = 0
                 Case "txtStepPercent2"
-                    txtStepPercent2_Leave(txtStepPercent2, New System.EventArgs())
+                    txtStepPercent2_LostFocus(txtStepPercent2, New System.EventArgs())
                     KeyAscii = 0
                 Case Else
                     KeyAscii = 0
