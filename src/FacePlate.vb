@@ -536,13 +536,13 @@ Err_:
     ''' UpdateForm sets Checked from Percent on every tick. A change of Percent in the model
     ''' therefore also resets all three per-row flags here.
     ''' </summary>
-    Private Sub rd_Percent_CheckedChanged_1(ByVal sender As Object, ByVal e As EventArgs) Handles rd_Percent.CheckedChanged
-        Dim P As Boolean
-        P = rd_Percent.Checked
-        ControlContext.Percent.value = P
-        ControlContext.PercentSP.value = P
-        ControlContext.PercentPV.value = P
-        ControlContext.PercentOP.value = P
+    Private Sub rd_Percent_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rd_Percent.CheckedChanged
+        Dim Percent As Boolean
+        Percent = rd_Percent.Checked
+        ControlContext.Percent.value = Percent
+        ControlContext.PercentSP.value = Percent
+        ControlContext.PercentPV.value = Percent
+        ControlContext.PercentOP.value = Percent
     End Sub
 
 

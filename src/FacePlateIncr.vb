@@ -475,7 +475,7 @@ ErrHandler0:
                 ControlContext.PercentOP.value = False
         End Select
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btTune.Click
+    Private Sub btTune_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btTune.Click
         ControlContext.LaunchFormView("Tune")
     End Sub
     Private Sub rd_Auto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_Auto.CheckedChanged
@@ -523,16 +523,16 @@ ErrHandler0:
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_Percent.CheckedChanged
-        Dim PercentPV As Boolean
-        PercentPV = rd_Percent.Checked
+    Private Sub rd_Percent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_Percent.CheckedChanged
+        Dim Percent As Boolean
+        Percent = rd_Percent.Checked
         ' This sets all four percent flags together, which overrides any per-quantity choices made
         ' from the context menu. UpdateForm sets rd_Percent from Percent on each tick, so a change
         ' to Percent in the model also raises this handler.
-        ControlContext.Percent.value = PercentPV
-        ControlContext.PercentSP.value = PercentPV
-        ControlContext.PercentPV.value = PercentPV
-        ControlContext.PercentOP.value = PercentPV
+        ControlContext.Percent.value = Percent
+        ControlContext.PercentSP.value = Percent
+        ControlContext.PercentPV.value = Percent
+        ControlContext.PercentOP.value = Percent
     End Sub
 
 End Class
