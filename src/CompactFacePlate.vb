@@ -119,11 +119,11 @@ Public Class CompactFacePlate
 End Sub
 
 Private Sub UpdateForm()
-    Dim ForceOn As Short, AutoOn As Short, ModeOn As Short, CascadeOn As Short
-    Dim PVtemp1 As Double, PVtemp2 As Double
-    Dim PVtemp1ps As Double, PVtemp2ps As Double
-    Dim SPtemp1ps As Double, SPtemp1 As Double
-    Dim units As String, SPPU As String, PVPU As String
+    Dim Mode As Short, AutoOn As Short, ManualOn As Short, CascadeOn As Short
+    Dim SP As Double, PV As Double
+    Dim SPPU As Double, PVPU As Double
+    Dim OPPU As Double, OPInd As Double
+    Dim units As String, OPStr As String, SPStr As String
     Dim CurrentTime As Double, CommInt As Double  ' current simulation time
 
 
@@ -131,7 +131,7 @@ Private Sub UpdateForm()
     ' the appropriate variables and reset the form's state
     '
     AutoOn = 1
-    ModeOn = 2
+    ManualOn = 2
     CascadeOn = 3
 
 
@@ -152,11 +152,11 @@ Private Sub UpdateForm()
     If (ControlContext.AutoMan.value = 1) Then
         ' AutoMan = 1 selects manual regardless of Cascade. Cascade is only consulted when AutoMan
         ' is not 1.
-        ForceOn = ModeOn
+        Mode = ManualOn
     ElseIf (ControlContext.Cascade.value = 0) Then
-        ForceOn = AutoOn
+        Mode = AutoOn
     Else
-        ForceOn = CascadeOn
+        Mode = CascadeOn
     End If
 
     ' Get current time to check for simulation reset
@@ -167,36 +167,36 @@ Private Sub UpdateForm()
     ' Setting Checked raises CheckedChanged, which writes the same mode back and calls UpdateForm
     ' again. The nested call sets an already checked button, which raises no event, so the
     ' recursion ends there.
-    If ForceOn = AutoOn Then _OptMode_0.Checked = True
-    If ForceOn = ModeOn Then _OptMode_1.Checked = True
-    If ForceOn = CascadeOn Then _OptMode_2.Checked = True
+    If Mode = AutoOn Then _OptMode_0.Checked = True
+    If Mode = ManualOn Then _OptMode_1.Checked = True
+    If Mode = CascadeOn Then _OptMode_2.Checked = True
 
     ' First read this block's values in process units
     '
-    PVtemp1 = ControlContext.SP.value("CurrentUnits")
+    SP = ControlContext.SP.value("CurrentUnits")
     ' SPs is read as a percent and shown with up to two decimals. The process value below keeps up
     ' to four.
-    PVtemp1ps = ControlContext.SPs.value
+    SPPU = ControlContext.SPs.value
 
     If ControlContext.PercentSP.value Then
-        PVPU = VBUtils_class.FormatAsString(PVtemp1ps, "###0.##")
+        SPStr = VBUtils_class.FormatAsString(SPPU, "###0.##")
     Else
-        PVPU = VBUtils_class.FormatAsString(PVtemp1, "#########0.####")
+        SPStr = VBUtils_class.FormatAsString(SP, "#########0.####")
     End If
 
     ' Now update the textbox
     '
-    If ForceOn = CascadeOn Then
+    If Mode = CascadeOn Then
         ' In cascade, make sure that the setpoint 
         ' is read-only displaying the value sent from another block.
         txtSP.ReadOnly = True
         txtSP.BackColor = System.Drawing.SystemColors.Control
-        txtSP.Text = PVPU
-    ElseIf ForceOn = ModeOn And ControlContext.Bumpless.value = "Yes" Then
-       ' In Auto with bumpless=yes then SP is read-only
+        txtSP.Text = SPStr
+    ElseIf Mode = ManualOn And ControlContext.Bumpless.value = "Yes" Then
+       ' In manual with bumpless=yes then SP is read-only
         txtSP.ReadOnly = True
         txtSP.BackColor = System.Drawing.SystemColors.Control
-        txtSP.Text = PVPU
+        txtSP.Text = SPStr
     Else
         ' In other modes, we can edit the value
         txtSP.ReadOnly = False
@@ -206,7 +206,7 @@ Private Sub UpdateForm()
         ' This way the control's text boxes do not lose focus 
         ' while the value is updated. 
         If (Not txtSP.Focused) Or Not ControlHasFocus Then _
-            txtSP.Text = PVPU
+            txtSP.Text = SPStr
     End If
     
     ' Update Tooltip with units
@@ -224,13 +224,13 @@ Private Sub UpdateForm()
 
     ' Get values for PV
     '
-    PVtemp2 = ControlContext.PV.value("CurrentUnits")
-    PVtemp2ps = ControlContext.PVs.value("CurrentUnits")
+    PV = ControlContext.PV.value("CurrentUnits")
+    PVPU = ControlContext.PVs.value("CurrentUnits")
 
     If ControlContext.PercentPV.value Then
-        txtPV.Text = VBUtils_class.FormatAsString(PVtemp2ps, "###0.##")
+        txtPV.Text = VBUtils_class.FormatAsString(PVPU, "###0.##")
     Else
-        txtPV.Text = VBUtils_class.FormatAsString(PVtemp2, "#########0.0###")
+        txtPV.Text = VBUtils_class.FormatAsString(PV, "#########0.0###")
     End If
 
     If ControlContext.PercentPV.value Then
@@ -247,30 +247,30 @@ Private Sub UpdateForm()
 
     ' Get values for OP
     '
-    SPtemp1 = ControlContext.OP.value("CurrentUnits")
-    SPtemp1ps = ControlContext.OPs.value
+    OPInd = ControlContext.OP.value("CurrentUnits")
+    OPPU = ControlContext.OPs.value
 
     If ControlContext.PercentOP.value Then
-        SPPU = VBUtils_class.FormatAsString(SPtemp1ps, "###0.##")
+        OPStr = VBUtils_class.FormatAsString(OPPU, "###0.##")
     Else
-        SPPU = VBUtils_class.FormatAsString(SPtemp1, "#########0.0###")
+        OPStr = VBUtils_class.FormatAsString(OPInd, "#########0.0###")
     End If
 
 
     ' Grab textbox values if we are in manual. This allows the user
     ' to change them. Otherwise, the textboxes are read only.
     '
-    If (ForceOn = ModeOn) Then
+    If (Mode = ManualOn) Then
         txtOP.ReadOnly = False
         txtOP.BackColor = System.Drawing.SystemColors.Window
         ' The same rule as for SP applies: in manual mode an OP edit in progress is not
         ' overwritten.
-        If Not txtOP.Focused Or Not ControlHasFocus Then txtOP.Text = SPPU
+        If Not txtOP.Focused Or Not ControlHasFocus Then txtOP.Text = OPStr
     Else
         txtOP.ReadOnly = True
         txtOP.BackColor = System.Drawing.SystemColors.Control
         ' Outside manual mode the OP box always tracks the block output.
-        txtOP.Text = SPPU
+        txtOP.Text = OPStr
     End If
 
     'Check to see if %
@@ -290,21 +290,21 @@ Private Sub UpdateForm()
 End Sub
 
 Private Sub txtSP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
-    Dim TempValue1, TempValue2, TempValue3, TempValue4, TempValue5, TempValue6 As Double
+    Dim SPoValue, PVmax, SPsValue, PVmin, PVminPU, PVmaxPU As Double
     ' First, verify that the SP is within the range of the block's
     ' parameters, and if not, then reset the textbox to the limit
-    TempValue5 = ControlContext.PVmin.value
-    TempValue6 = ControlContext.PVmax.value
+    PVminPU = ControlContext.PVmin.value
+    PVmaxPU = ControlContext.PVmax.value
     ' Go to process units if in PC
     If ControlContext.PercentSP.value Then
-        TempValue4 = ControlContext.PVmin.value("CurrentUnits")
-        TempValue2 = ControlContext.PVmax.value("CurrentUnits")
+        PVmin = ControlContext.PVmin.value("CurrentUnits")
+        PVmax = ControlContext.PVmax.value("CurrentUnits")
         ' Non-numeric text in percent mode writes nothing, but SPs is still recomputed below from
         ' the current SPo.
         If IsNumeric(txtSP.Text) Then
             ' Percent is mapped linearly onto the PV range. With PVmin 0, PVmax 200 and text 25, 0
             ' + 25 * 200 / 100 = 50 goes into the hidden box.
-            txtSPPU.Text = CStr(TempValue4 + CDbl(txtSP.Text) * (TempValue2 - TempValue4) / 100)
+            txtSPPU.Text = CStr(PVmin + CDbl(txtSP.Text) * (PVmax - PVmin) / 100)
             UpdateValueDiff(ControlContext.Resolve("SPo"), txtSPPU)
             Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPPU)
         End If
@@ -315,30 +315,30 @@ Private Sub txtSP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs 
     End If
     ' SPs is derived from SPo, so SPo must be written above before this read. With PVmin 0, PVmax
     ' 200 and SPo 50, SPs becomes 100 * 50 / 200 = 25.
-    TempValue1 = ControlContext.SPo.value
+    SPoValue = ControlContext.SPo.value
     ' With a span of 1e-6 or less the division is skipped and SPs keeps its previous value.
-    If TempValue6 - TempValue5 > 0.000001 Then
-        TempValue3 = 100 * (TempValue1 - TempValue5) / (TempValue6 - TempValue5)
+    If PVmaxPU - PVminPU > 0.000001 Then
+        SPsValue = 100 * (SPoValue - PVminPU) / (PVmaxPU - PVminPU)
         ' The derived percent is clamped to the limits of SPs itself before it is written.
-        If TempValue3 > ControlContext.SPs.Upper Then
+        If SPsValue > ControlContext.SPs.Upper Then
             ControlContext.SPs.value = ControlContext.SPs.Upper
-        ElseIf TempValue3 < ControlContext.SPs.Lower Then
+        ElseIf SPsValue < ControlContext.SPs.Lower Then
             ControlContext.SPs.value = ControlContext.SPs.Lower
         Else
-            ControlContext.SPs.value = TempValue3
+            ControlContext.SPs.value = SPsValue
         End If
     End If
 End Sub
 
 Private Sub txtOP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
     'Get values from the OP textbox
-    Dim TempValue1, TempValue2, TempValue3, TempValue4, TempValue5 As Double
+    Dim OPmanValue, OPminPU, OPmin, OPmaxPU, OPmax As Double
 
     If ControlContext.PercentOP.value Then
-        TempValue3 = ControlContext.OPmin.value("CurrentUnits")
-        TempValue5 = ControlContext.OPmax.value("CurrentUnits")
+        OPmin = ControlContext.OPmin.value("CurrentUnits")
+        OPmax = ControlContext.OPmax.value("CurrentUnits")
         If IsNumeric(txtOP.Text) Then
-            txtOPPU.Text = CStr(TempValue3 + CDbl(txtOP.Text) * (TempValue5 - TempValue3) / 100)
+            txtOPPU.Text = CStr(OPmin + CDbl(txtOP.Text) * (OPmax - OPmin) / 100)
             UpdateValueDiff(ControlContext.Resolve("OPman"), txtOPPU)
         End If
     Else
@@ -352,12 +352,12 @@ Private Sub txtOP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs 
     Else
         Utils.UpdateValue(ControlContext.Resolve("OP"), txtOP)
     End If
-    TempValue1 = ControlContext.OPman.value
-    TempValue2 = ControlContext.OPmin.value
-    TempValue4 = ControlContext.OPmax.value
+    OPmanValue = ControlContext.OPman.value
+    OPminPU = ControlContext.OPmin.value
+    OPmaxPU = ControlContext.OPmax.value
     ' With OPman 30, OPmin 0 and OPmax 60, OPs becomes 100 * 30 / 60 = 50. A span of 1e-6 or less
     ' leaves OPs unchanged.
-    If TempValue4 - TempValue2 > 0.000001 Then ControlContext.OPs.value = 100 * (TempValue1 - TempValue2) / (TempValue4 - TempValue2)
+    If OPmaxPU - OPminPU > 0.000001 Then ControlContext.OPs.value = 100 * (OPmanValue - OPminPU) / (OPmaxPU - OPminPU)
 
 End Sub
 

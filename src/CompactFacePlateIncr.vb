@@ -169,7 +169,7 @@ Imports DynamicsShared
             ' AutoMan holds 1 for manual, so it maps to the local MAN_ code; AUTO_, MAN_ and CAS_
             ' are display codes only, not model values. With AutoMan at 0, any nonzero Cascade
             ' means cascade.
-            If ControlContext.AutoMan.value = AUTO_ Then
+            If ControlContext.AutoMan.value = 1 Then
                 Am = MAN_
             ElseIf ControlContext.Cascade.value = 0 Then
                 Am = AUTO_
@@ -422,7 +422,7 @@ Imports DynamicsShared
     End Sub
 
     Private Sub RegisterVars()
-        On Error GoTo L2
+        On Error GoTo RegError
 
         Dim i As Short
         ' This polls up to 10 times at 0.5 s, about 5 s in all, for the context to appear.
@@ -435,7 +435,7 @@ Imports DynamicsShared
         ' next update.
         VarsRegistered = True
         Exit Sub
-L2:
+RegError:
         VBUtils_class.ADMsgBox("Error initializing CompactFacePlateIncr. CompactFacePlateIncr may only be used with model PID." & vbCrLf & "Check that you are not using CompactFacePlateIncr with another model.", MsgBoxStyle.Exclamation, "CompactFacePlateIncr Initialization Error")
     End Sub
 

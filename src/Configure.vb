@@ -386,18 +386,18 @@ Partial Public Class Configure
 
 #Region "Private Methods/Functions"
     Private Function GetTabIndex(ByRef Con As System.Windows.Forms.Control) As Object
-        On Error GoTo L0
+        On Error GoTo Error_GetTabIndex
         GetTabIndex = Con.TabIndex
         Exit Function
-L0:
+Error_GetTabIndex:
         GetTabIndex = 0
     End Function
 
     Private Function IsTabStop(ByRef Con As System.Windows.Forms.Control) As Object
-        On Error GoTo L0
+        On Error GoTo Error_GetTabStop
         IsTabStop = Con.TabStop
         Exit Function
-L0:
+Error_GetTabStop:
         IsTabStop = False
     End Function
 

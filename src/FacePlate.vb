@@ -217,25 +217,25 @@ Public Class FacePlate
 
     Private Sub txtSP_LostFocus(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
 
-        Dim Max As Double
-        Dim Min As Double
+        Dim PVminPU As Double
+        Dim PVmaxPU As Double
 
-        Dim MaxOP As Double
-        Dim MinOP As Double
-        Dim OP As Double
-        Dim OPInd As Double
+        Dim PVmin As Double
+        Dim PVmax As Double
+        Dim SPsValue As Double
+        Dim SPoValue As Double
 
 
-        Max = ControlContext.PVmin.value
-        Min = ControlContext.PVmax.value
+        PVminPU = ControlContext.PVmin.value
+        PVmaxPU = ControlContext.PVmax.value
 
         If ControlContext.PercentSP.value Then
-            MaxOP = ControlContext.PVmin.value("CurrentUnits")
-            MinOP = ControlContext.PVmax.value("CurrentUnits")
+            PVmin = ControlContext.PVmin.value("CurrentUnits")
+            PVmax = ControlContext.PVmax.value("CurrentUnits")
             If IsNumeric(txtSP.Text) Then
                 ' Percent to engineering units: PVmin + pct * (PVmax - PVmin) / 100, e.g. PVmin 0,
                 ' PVmax 200, typed 25 gives 50.
-                txtSPPU.Text = CStr(MaxOP + CDbl(txtSP.Text) * (MinOP - MaxOP) / 100)
+                txtSPPU.Text = CStr(PVmin + CDbl(txtSP.Text) * (PVmax - PVmin) / 100)
                 ' SPo is written before SP. UpdateValueDiff may nudge the text, and SP then
                 ' receives that nudged text.
                 UpdateValueDiff(ControlContext.Resolve("SPo"), txtSPPU)
@@ -247,19 +247,19 @@ Public Class FacePlate
         End If
 
         ' SPs is derived from SPo after the write, even when the typed percent was not numeric.
-        OPInd = ControlContext.SPo.value
+        SPoValue = ControlContext.SPo.value
 
-        ' Max holds PVmin and Min holds PVmax. SPs is only recomputed when PVmax exceeds PVmin by
+        ' SPs is only recomputed when PVmax exceeds PVmin by
         ' more than 1e-6, which avoids dividing by a zero or inverted range. E.g. PVmin 0, PVmax
         ' 200, SPo 50 gives 25, clamped to the SPs bounds.
-        If Min - Max > 0.000001 Then
-            OP = 100 * (OPInd - Max) / (Min - Max)
-            If OP > ControlContext.SPs.Upper Then
+        If PVmaxPU - PVminPU > 0.000001 Then
+            SPsValue = 100 * (SPoValue - PVminPU) / (PVmaxPU - PVminPU)
+            If SPsValue > ControlContext.SPs.Upper Then
                 ControlContext.SPs.value = ControlContext.SPs.Upper
-            ElseIf OP < ControlContext.SPs.Lower Then
+            ElseIf SPsValue < ControlContext.SPs.Lower Then
                 ControlContext.SPs.value = ControlContext.SPs.Lower
             Else
-                ControlContext.SPs.value = OP
+                ControlContext.SPs.value = SPsValue
             End If
         End If
 
@@ -268,15 +268,15 @@ Public Class FacePlate
     Private Sub txtOP_LostFocus(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
 
         Dim OP As Double
-        Dim MaxOPInd As Double
-        Dim MinOPInd As Double
+        Dim OPmin As Double
+        Dim OPmax As Double
 
         If ControlContext.PercentOP.value Then
-            MaxOPInd = ControlContext.OPmin.value("CurrentUnits")
-            MinOPInd = ControlContext.OPmax.value("CurrentUnits")
+            OPmin = ControlContext.OPmin.value("CurrentUnits")
+            OPmax = ControlContext.OPmax.value("CurrentUnits")
             If IsNumeric(txtOP.Text) Then
                 ' Same percent to units mapping as the setpoint, using the OP limits.
-                txtOPPU.Text = CStr(MaxOPInd + CDbl(txtOP.Text) * (MinOPInd - MaxOPInd) / 100)
+                txtOPPU.Text = CStr(OPmin + CDbl(txtOP.Text) * (OPmax - OPmin) / 100)
                 UpdateValueDiff(ControlContext.Resolve("OPman"), txtOPPU)
             End If
         Else
@@ -290,12 +290,12 @@ Public Class FacePlate
         End If
 
         OP = ControlContext.OPman.value
-        MaxOPInd = ControlContext.OPmin.value
-        MinOPInd = ControlContext.OPmax.value
+        OPmin = ControlContext.OPmin.value
+        OPmax = ControlContext.OPmax.value
 
         ' Unlike SPs, OPs is not clamped. E.g. OPmin 0, OPmax 50, OPman 10 gives OPs 20.
-        If MinOPInd - MaxOPInd > 0.000001 Then
-            ControlContext.OPs.value = 100 * (OP - MaxOPInd) / (MinOPInd - MaxOPInd)
+        If OPmax - OPmin > 0.000001 Then
+            ControlContext.OPs.value = 100 * (OP - OPmin) / (OPmax - OPmin)
         End If
 
     End Sub

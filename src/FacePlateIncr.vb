@@ -29,20 +29,16 @@ CleanUp:
         Dim enumAuto As Short
         Dim enumMan As Short
         Dim enumCascade As Short
-        Dim Units As String
         Dim PvPercent As Double
         Dim OpPercent As Double
         Dim SpPercent As Double
-        Dim SpRemote As Double
         Dim SpLocal As Double
         Dim PVmin As Double
         Dim PVmax As Double
         Dim PV As Double
-        Dim PVLocal As Double
         Dim OPmin As Double
         Dim OPmax As Double
         Dim OP As Double
-        Dim OPLocal As Double
         Dim AutoMan As Short
         Dim Width As Short
         Dim TCurr As Double
@@ -106,13 +102,13 @@ CleanUp:
             OPmin = ControlContext.OPmin.value("CurrentUnits")
             OPmax = ControlContext.OPmax.value("CurrentUnits")
             SpLocal = ControlContext.SP.value("CurrentUnits")
-            SpRemote = ControlContext.SPs.value
+            SpPercent = ControlContext.SPs.value
 
             Dim SpText As String
             ' In percent mode the SP text comes from SPs, the percent value. Otherwise it comes
             ' from SP in current units.
             If ControlContext.PercentSP.value Then
-                SpText = VBUtils_class.FormatAsString(SpRemote, "###0.##")
+                SpText = VBUtils_class.FormatAsString(SpPercent, "###0.##")
             Else
                 SpText = VBUtils_class.FormatAsString(SpLocal, "#########0.####")
             End If
@@ -138,7 +134,7 @@ CleanUp:
                 End If
             End If
 
-            Dim Units5 As String
+            Dim SpUnits As String
             ' Display SP in engineering or % units and set SP bar
             If (Abs(PVmax - PVmin) > 0.000001) Then
                 ' The bar width is the fraction of the PV range, clipped to 0..1, times the
@@ -157,22 +153,22 @@ CleanUp:
                 tbx_SP.Width = Width
             End If
             If ControlContext.PercentSP.value Then
-                Units5 = "%"
+                SpUnits = "%"
             Else
-                Units5 = ControlContext.SP.Units
+                SpUnits = ControlContext.SP.Units
             End If
-            If Units5 <> "" Then
-                Me.ToolTip1.SetToolTip(lblSP, "Set Point (" & Units5 & ")")
+            If SpUnits <> "" Then
+                Me.ToolTip1.SetToolTip(lblSP, "Set Point (" & SpUnits & ")")
             Else
                 Me.ToolTip1.SetToolTip(lblSP, "Set Point")
             End If
 
             PV = ControlContext.PV.value("CurrentUnits")
             ' PVs is shown as the percent PV. PV is shown in current units.
-            PVLocal = ControlContext.PVs.value("CurrentUnits")
+            PvPercent = ControlContext.PVs.value("CurrentUnits")
 
             If ControlContext.PercentPV.value Then
-                txtPV.Text = VBUtils_class.FormatAsString(PVLocal, "###0.##")
+                txtPV.Text = VBUtils_class.FormatAsString(PvPercent, "###0.##")
             Else
                 txtPV.Text = VBUtils_class.FormatAsString(PV, "#########0.0###")
             End If
@@ -189,14 +185,14 @@ CleanUp:
             If tbx_PV.Width <> Width Then
                 tbx_PV.Width = Width
             End If
-            Dim Units6 As String
+            Dim PvUnits As String
             If ControlContext.PercentPV.value Then
-                Units6 = "%"
+                PvUnits = "%"
             Else
-                Units6 = ControlContext.PV.Units
+                PvUnits = ControlContext.PV.Units
             End If
-            If Units6 <> "" Then
-                Me.ToolTip1.SetToolTip(lblPV, "Process Variable (" & Units6 & ")")
+            If PvUnits <> "" Then
+                Me.ToolTip1.SetToolTip(lblPV, "Process Variable (" & PvUnits & ")")
             Else
                 Me.ToolTip1.SetToolTip(lblPV, "Process Variable")
             End If
@@ -204,7 +200,7 @@ CleanUp:
             ' Update output:
             OP = ControlContext.OP.value("CurrentUnits")
             ' OPs is read without "CurrentUnits" and is shown as the percent output.
-            OPLocal = ControlContext.OPs.value
+            OpPercent = ControlContext.OPs.value
             ' Move OP bar and set limits for OP bar
             If (Abs(OPmax - OPmin) > 0.000001) Then
                 Width = Utils.Clip((OP - OPmin) / (OPmax - OPmin), 0.0, 1.0) * tbx_OPB.Width
@@ -219,7 +215,7 @@ CleanUp:
             End If
             Dim OpStr As String
             If ControlContext.PercentOP.value Then
-                OpStr = VBUtils_class.FormatAsString(OPLocal, "###0.##")
+                OpStr = VBUtils_class.FormatAsString(OpPercent, "###0.##")
             Else
                 OpStr = VBUtils_class.FormatAsString(OP, "#########0.0###")
             End If
@@ -236,14 +232,14 @@ CleanUp:
                 txtOP.Text = OpStr
             End If
 
-            Dim Units8 As String
+            Dim OpUnits As String
             If ControlContext.PercentOP.value Then
-                Units8 = "%"
+                OpUnits = "%"
             Else
-                Units8 = ControlContext.OP.Units
+                OpUnits = ControlContext.OP.Units
             End If
-            If Units8 <> "" Then
-                Me.ToolTip1.SetToolTip(lblOP, "Output (" & Units8 & ")")
+            If OpUnits <> "" Then
+                Me.ToolTip1.SetToolTip(lblOP, "Output (" & OpUnits & ")")
             Else
                 Me.ToolTip1.SetToolTip(lblOP, "Output")
             End If
@@ -266,10 +262,8 @@ CleanUp:
         Dim PVminPU As Double
         Dim PVmaxPU As Double
         Dim SpLocal As Double
-        Dim SpRemote As Double
         Dim SpPercentLoc As Double
         Dim SaveLocal As String
-        Dim OPval As Double
         PVminPU = ControlContext.PVmin.value
         PVmaxPU = ControlContext.PVmax.value
 
@@ -323,7 +317,6 @@ CleanUp:
         Dim OPminPU As Double
         Dim OPmin As Double
         Dim OPmax As Double
-        Dim OPman As Double
         Dim OPval As Double
         Dim SaveLocal As String
 

@@ -1086,15 +1086,15 @@ InitError:
     ''' Converts an entered value to minutes. Worked: 90 s becomes 1.5 and 2 hr becomes 120. Any
     ''' other unit returns 0.
     ''' </summary>
-    Private Function TimeToMin(ByRef Val_Renamed As Single, ByRef UOM As String) As Single
+    Private Function TimeToMin(ByRef Value As Single, ByRef UOM As String) As Single
 
         Select Case UOM
             Case "s"
-                TimeToMin = Val_Renamed / 60
+                TimeToMin = Value / 60
             Case "min"
-                TimeToMin = Val_Renamed
+                TimeToMin = Value
             Case "hr"
-                TimeToMin = Val_Renamed * 60
+                TimeToMin = Value * 60
         End Select
 
     End Function
