@@ -167,7 +167,7 @@ Partial Public Class Configure
     End Sub
 
     Private Sub UpdateForm()
-        Dim C As Object, txt As String
+        Dim txt As String
 
         ' The first tick runs InitForm here rather than in UserControl_Show, so the UOM lists are
         ' filled only after the timer has started.
@@ -180,12 +180,11 @@ Partial Public Class Configure
                           "Gamma", "Bumpless", "DBlow", "DBhi")
 
         'Display Algorithm
-        C = ControlContext.Algorithm.value
         ' A control that has focus is left alone so the periodic refresh does not overwrite a
         ' choice or an entry the user is still making. The same rule is applied in UpdateUOMcmb
         ' and UpdateText.
         If Not IsActive(cmbAlgorithm) Then
-            cmbAlgorithm.Text = C
+            cmbAlgorithm.Text = ControlContext.Algorithm.value
         End If
 
         'Display_Action

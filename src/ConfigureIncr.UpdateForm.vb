@@ -9,7 +9,7 @@ Partial Public Class ConfigureIncr
 	''' before any field is written.
 	''' </summary>
 	Private Sub UpdateForm()
-		Dim i As String
+		Dim ActionText As String
 
 		If Not FormInit Then
 			Call InitForm()
@@ -20,16 +20,15 @@ Partial Public Class ConfigureIncr
         ' here.
         Call ControlContext.Updatevariables("Algorithm", "SP", "OPMan", "Action", "Gain", "IntegralTime", "DerivTime", "PVmin", "PVMax", "OPmin", "OPmax", "OPClipping", "PVClipping", "SPClipping", "Alpha", "Beta", "Gamma", "PVTrack", "InitMaster", "PVFilter", "DBlow", "DBhi", "Honeywell_Type", "Honeywell_K", "Honeywell_T1", "Honeywell_T2", "Honeywell_a", "Foxboro_Type", "Foxboro_P", "Foxboro_I", "Foxboro_D", "Foxboro_A", "Foxboro_b", "Foxboro_fr", "Foxboro_KD", "Foxboro_mf", "Foxboro_mb", "Yokogawa_Type", "Yokogawa_Kp", "Yokogawa_TI", "Yokogawa_TD", "Yokogawa_Ks", "Yokogawa_PB", "Yokogawa_SH", "Yokogawa_SL", "Yokogawa_MSH", "Yokogawa_MSL", "UsePVFilter")
 
-		Dim algorithmValue As Object = ControlContext.Algorithm.value
 		' A focused combo is left alone so a refresh does not overwrite a choice the user is still
 		' making. With Option Strict Off, the Object value is converted to text implicitly.
-		If Not cmbAlgorithm.Focused Then cmbAlgorithm.Text = algorithmValue
+		If Not cmbAlgorithm.Focused Then cmbAlgorithm.Text = ControlContext.Algorithm.value
 
-		' The Action text is kept in i because the horizontal option buttons at the end reuse it.
-		i = ControlContext.Action.value
+		' The Action text is kept in ActionText because the horizontal option buttons at the end reuse it.
+		ActionText = ControlContext.Action.value
 		' Any value other than "Direct", including an empty one, shows as Reverse. The two buttons
 		' are always opposite.
-		optDirect.Checked = (i = "Direct")
+		optDirect.Checked = (ActionText = "Direct")
 		optReverse.Checked = Not optDirect.Checked
 
 		'simplified to just call UpdateUOM for each variable
@@ -114,7 +113,7 @@ Partial Public Class ConfigureIncr
 		Utils.UpdateChk(ControlContext.Resolve("UsePVFilter"), chkUsePVFilterH)
 		Utils.UpdateChk(ControlContext.Resolve("UsePVFilter"), chkUsePVFilterY)
 
-		optDirectV.Checked = (i = "Direct")
+		optDirectV.Checked = (ActionText = "Direct")
 		' This follows the vertical optDirect, which was set from the same test as optDirectV.
 		' Both layouts therefore show the same direction.
 		optReverseV.Checked = Not optDirect.Checked
