@@ -17,7 +17,7 @@ Public Class CompactFacePlate
         ' The tag records which label opened the shared context menu: 1 for SP, 2 for PV, 3 for
         ' OP. The menu click handlers read it. While the tag is still unset, no Case matches and a
         ' click changes nothing.
-        mnuUOM.Tag = CStr(3)
+        mnuUOM.Tag = "3"
 
         ' The check marks are refreshed on every right-click, so the menu always reflects the flag
         ' of the label that was clicked.
@@ -31,7 +31,7 @@ Public Class CompactFacePlate
     End Sub
 
     Private Sub lblPV_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblPV.MouseDown
-        mnuUOM.Tag = CStr(2)
+        mnuUOM.Tag = "2"
         If ControlContext.PercentPV.value Then
             mnuPercent.Checked = True
             mnuProcess.Checked = False
@@ -43,7 +43,7 @@ Public Class CompactFacePlate
 
 
     Private Sub lblSP_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblSP.MouseDown
-        mnuUOM.Tag = CStr(1)
+        mnuUOM.Tag = "1"
         If ControlContext.PercentSP.value Then
             mnuPercent.Checked = True
             mnuProcess.Checked = False
@@ -54,24 +54,24 @@ Public Class CompactFacePlate
     End Sub
 
     Public Sub mnuPercent_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPercent.Click
-        ' The tag is a string, so each Case compares against the CStr form.
+        ' The tag is a string, so each Case compares strings.
         Select Case mnuUOM.Tag
-        Case CStr(1)
+        Case "1"
             ControlContext.PercentSP.value = True
-        Case CStr(2)
+        Case "2"
             ControlContext.PercentPV.value = True
-        Case CStr(3)
+        Case "3"
             ControlContext.PercentOP.value = True
         End Select
     End Sub
 
     Public Sub mnuProcess_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuProcess.Click
         Select Case mnuUOM.Tag
-        Case CStr(1)
+        Case "1"
         ControlContext.PercentSP.value = False
-        Case CStr(2)
+        Case "2"
         ControlContext.PercentPV.value = False
-        Case CStr(3)
+        Case "3"
         ControlContext.PercentOP.value = False
         End Select
     End Sub
@@ -363,7 +363,6 @@ End Sub
 
 Protected Overrides Sub UserControl_Show()
 
-    Dim rt As Integer
     Dim Title As String
     Dim OutHwnd As Integer
 
@@ -381,7 +380,7 @@ Protected Overrides Sub UserControl_Show()
     Title = ControlContext.Name
     ' The caption of the containing window is set to the block name.
     OutHwnd = Utils.GetOCXWhWnd(Handle.ToInt32)
-    rt = DynamicsShared.VBConstants.SetWindowText(OutHwnd, Title)
+    DynamicsShared.VBConstants.SetWindowText(OutHwnd, Title)
 
     ControlHasFocus = True
 
@@ -442,19 +441,19 @@ Private Sub UpdateValueDiff(ByRef Variable As Object, ByRef TxtBox As System.Win
             TxtBox.Text = VBUtils_class.FormatAsString(VarValue * 1.000001, "#########0.######")
         End If
         ' This runs for any numeric text, whether or not the value changed.
-        Utils.Numbox_CheckandSet(TxtBox, Variable, CStr(Variable.Units))
+        Utils.Numbox_CheckandSet(TxtBox, Variable, Variable.Units)
     End If
 End Sub
 
 Private Sub txtSP_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSP.KeyPress
     ' Enter commits the value exactly as leaving the box does.
-    If e.KeyChar = Chr(13) Then
+    If e.KeyChar = Chr(Keys.Return) Then
         txtSP_LostFocus(sender, New System.EventArgs())
     End If
 End Sub
 
 Private Sub txtOP_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOP.KeyPress
-    If e.KeyChar = Chr(13) Then
+    If e.KeyChar = Chr(Keys.Return) Then
         txtOP_LostFocus(sender, New System.EventArgs())
     End If
 End Sub

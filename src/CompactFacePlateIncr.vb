@@ -21,7 +21,7 @@ Imports DynamicsShared
     ''' 3 OP), and the check marks are synced before the menu opens.
     ''' </summary>
     Private Sub lblOP_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblOP.MouseDown
-        mnuUOM.Tag = CStr(3)
+        mnuUOM.Tag = "3"
         If ControlContext.PercentOP.value Then
             mnuPercent.Checked = True
             mnuProcess.Checked = False
@@ -32,7 +32,7 @@ Imports DynamicsShared
     End Sub
 
     Private Sub lblPV_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblPV.MouseDown
-        mnuUOM.Tag = CStr(2)
+        mnuUOM.Tag = "2"
         If ControlContext.PercentPV.value Then
             mnuPercent.Checked = True
             mnuProcess.Checked = False
@@ -43,7 +43,7 @@ Imports DynamicsShared
     End Sub
 
     Private Sub lblSP_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblSP.MouseDown
-        mnuUOM.Tag = CStr(1)
+        mnuUOM.Tag = "1"
         If ControlContext.PercentSP.value Then
             mnuPercent.Checked = True
             mnuProcess.Checked = False
@@ -59,13 +59,13 @@ Imports DynamicsShared
     Public Sub mnuPercent_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPercent.Click
         Dim tagID As Object
         tagID = Me.mnuUOM.Tag
-        ' Tag holds a string, so it is compared with CStr values; an empty Tag matches none and
+        ' Tag holds a string, so it is compared with strings; an empty Tag matches none and
         ' the click does nothing.
-        If tagID = CStr(1) Then
+        If tagID = "1" Then
             ControlContext.PercentSP.value = True
-        ElseIf tagID = CStr(2) Then
+        ElseIf tagID = "2" Then
             ControlContext.PercentPV.value = True
-        ElseIf tagID = CStr(3) Then
+        ElseIf tagID = "3" Then
             ControlContext.PercentOP.value = True
         End If
 
@@ -74,11 +74,11 @@ Imports DynamicsShared
     Public Sub mnuProcess_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuProcess.Click
         Dim tagID As Object
         tagID = Me.mnuUOM.Tag
-        If tagID = CStr(1) Then
+        If tagID = "1" Then
             ControlContext.PercentSP.value = False
-        ElseIf tagID = CStr(2) Then
+        ElseIf tagID = "2" Then
             ControlContext.PercentPV.value = False
-        ElseIf tagID = CStr(3) Then
+        ElseIf tagID = "3" Then
             ControlContext.PercentOP.value = False
         End If
     End Sub
@@ -93,7 +93,6 @@ Imports DynamicsShared
             ControlContext.Cascade.value = 0
             UpdateForm()
         End If
-        Return
     End Sub
 
     ''' <summary>
@@ -105,7 +104,6 @@ Imports DynamicsShared
             ControlContext.Cascade.value = 0
             UpdateForm()
         End If
-        Return
     End Sub
 
     ''' <summary>
@@ -117,7 +115,6 @@ Imports DynamicsShared
             ControlContext.Cascade.value = 1
             UpdateForm()
         End If
-        Return
     End Sub
 
     ''' <summary>
@@ -299,7 +296,6 @@ Imports DynamicsShared
         Dim PVscl As Double
         Dim PVsch As Double
         Dim SPsc As Double
-        Dim SPpu As Double
         Dim SPsc2 As Double
         Dim SPscl As Double
         Dim SPsch As Double
@@ -347,11 +343,7 @@ Imports DynamicsShared
     Private Sub txtOP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
         Dim OPscl As Double
         Dim OPsch As Double
-        Dim OPsc As Double
-        Dim OPpu As Double
         Dim OPsc2 As Double
-        Dim OPscp As Double
-        Dim OPscpl As Double
         Dim ST As String
         If ControlContext.PercentOP.value Then
             OPscl = ControlContext.OPmin.value("CurrentUnits")
@@ -402,17 +394,15 @@ Imports DynamicsShared
 
         ' Update caption
         Dim Str As String
-        Dim l As Integer
-        Dim RetVal As Integer
         Dim WhWnd As Integer
 
 
         Str = ControlContext.Name
 
-        WhWnd = Utils.GetOCXWhWnd(CInt(Me.Handle.ToInt32))
+        WhWnd = Utils.GetOCXWhWnd(Me.Handle.ToInt32)
 
         ' The host window gets ControlContext.Name as its caption.
-        RetVal = VBConstants.SetWindowText(WhWnd, Str)
+        VBConstants.SetWindowText(WhWnd, Str)
 
         ' From here on, focused edit boxes are protected from timer refreshes.
         ControlHasFocus = True

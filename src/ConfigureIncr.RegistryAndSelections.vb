@@ -61,14 +61,13 @@ QueryValueExError:
     Function QueryValue(ByRef lPredefinedKey As Integer, ByRef sKeyName As String, ByRef sValueName As String)
 
         'Get the subkey handle
-        Dim lRetVal As Integer
         Dim hKey As Integer
         Dim vValue As Object
         vValue = Nothing
-        lRetVal = DynamicsShared.VBConstants.RegOpenKeyEx(lPredefinedKey, sKeyName, 0, 63, hKey)
+        DynamicsShared.VBConstants.RegOpenKeyEx(lPredefinedKey, sKeyName, 0, 63, hKey)
 
         'Query the value
-        lRetVal = QueryValueEx(hKey, sValueName, vValue)
+        QueryValueEx(hKey, sValueName, vValue)
 
         'Return the value
         QueryValue = vValue

@@ -304,7 +304,7 @@ Public Class FacePlate
 
         ' Enter commits without leaving the box. Leaving it later commits the same text again
         ' through LostFocus.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Return) Then
             txtSP_LostFocus(sender, New System.EventArgs())
         End If
 
@@ -312,7 +312,7 @@ Public Class FacePlate
 
     Private Sub txtOP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOP.KeyPress
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Return) Then
             txtOP_LostFocus(sender, New System.EventArgs())
         End If
 
@@ -320,7 +320,6 @@ Public Class FacePlate
 
     Protected Overloads Overrides Sub UserControl_Show()
 
-        Dim ret As Integer
         Dim ControlWindowText As String
         Dim ParentWhWnd As Integer
 
@@ -337,7 +336,7 @@ Public Class FacePlate
         ControlWindowText = ControlContext.Name
         ' The hosting window's caption is set to the block name.
         ParentWhWnd = Utils.GetOCXWhWnd(Me.Handle.ToInt32)
-        ret = DynamicsShared.VBConstants.SetWindowText(ParentWhWnd, ControlWindowText)
+        DynamicsShared.VBConstants.SetWindowText(ParentWhWnd, ControlWindowText)
         ControlHasFocus = True
         tmr1.Enabled = True
 
@@ -407,8 +406,7 @@ Err_:
 
         End If
 
-        Dim Units As String = Variable.Units
-        Utils.Numbox_CheckandSet(TxtBox, Variable, Units)
+        Utils.Numbox_CheckandSet(TxtBox, Variable, Variable.Units)
 
     End Sub
 
@@ -419,7 +417,7 @@ Err_:
 
         ' The tag records which row the context menu opened on: 1 for SP, 2 for PV, 3 for OP. The
         ' menu handlers read it back.
-        mnuUOM.Tag = CStr(3)
+        mnuUOM.Tag = "3"
 
         If ControlContext.PercentOP.value Then
             mnuPercent.Checked = True
@@ -433,7 +431,7 @@ Err_:
 
     Private Sub lblPV_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblPV.MouseDown
 
-        mnuUOM.Tag = CStr(2)
+        mnuUOM.Tag = "2"
 
         If ControlContext.PercentPV.value Then
             mnuPercent.Checked = True
@@ -447,7 +445,7 @@ Err_:
 
     Private Sub lblSP_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblSP.MouseDown
 
-        mnuUOM.Tag = CStr(1)
+        mnuUOM.Tag = "1"
 
         If ControlContext.PercentSP.value Then
             mnuPercent.Checked = True
@@ -464,11 +462,11 @@ Err_:
         ' Tag holds a string, so the cases compare strings. With any other tag, nothing is
         ' changed.
         Select Case mnuUOM.Tag
-            Case CStr(1)
+            Case "1"
                 ControlContext.PercentSP.value = True
-            Case CStr(2)
+            Case "2"
                 ControlContext.PercentPV.value = True
-            Case CStr(3)
+            Case "3"
                 ControlContext.PercentOP.value = True
         End Select
 
@@ -478,11 +476,11 @@ Err_:
     Public Sub mnuProcess_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuProcess.Click
 
         Select Case mnuUOM.Tag
-            Case CStr(1)
+            Case "1"
                 ControlContext.PercentSP.value = False
-            Case CStr(2)
+            Case "2"
                 ControlContext.PercentPV.value = False
-            Case CStr(3)
+            Case "3"
                 ControlContext.PercentOP.value = False
         End Select
 

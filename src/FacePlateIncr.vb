@@ -365,19 +365,18 @@ CleanUp:
     Private Sub txtSP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSP.KeyPress
         ' Enter commits the entry the same way as leaving the box does. Losing focus later runs
         ' the same write again.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             Call txtSP_LostFocus(sender, New EventArgs)
         End If
     End Sub
 
     Private Sub txtOP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOP.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             Call txtOP_LostFocus(sender, New System.EventArgs)
         End If
     End Sub
 
     Protected Overrides Sub UserControl_Show()
-        Dim retVal%
         Dim ctlName As String
         ' Without a context or a path, Utils is never created and the timer is never started.
         If ControlContext Is Nothing Then Exit Sub
@@ -387,7 +386,7 @@ CleanUp:
 
         ctlName = ControlContext.Name
         ' The hosting window title is set to the block name.
-        retVal = VBConstants.SetWindowText(Utils.GetOCXWhWnd(Me.Handle.ToInt32), ctlName)
+        VBConstants.SetWindowText(Utils.GetOCXWhWnd(Me.Handle.ToInt32), ctlName)
 
         ControlHasFocus = True
 
@@ -415,7 +414,7 @@ ErrHandler0:
     Private Sub lblOP_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblOP.MouseDown
         ' The Tag tells the shared context menu which quantity it acts on: 1 = SP, 2 = PV, 3 = OP.
         ' It must be set on MouseDown, before the menu opens.
-        mnuUOM.Tag = CStr(3)
+        mnuUOM.Tag = "3"
         If ControlContext.PercentOP.value Then
             mnuPercent.Checked = True
             mnuProcess.Checked = False
@@ -426,7 +425,7 @@ ErrHandler0:
     End Sub
 
     Private Sub lblPV_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblPV.MouseDown
-        mnuUOM.Tag = CStr(2)
+        mnuUOM.Tag = "2"
         If ControlContext.PercentPV.value Then
             mnuPercent.Checked = True
             mnuProcess.Checked = False
@@ -437,7 +436,7 @@ ErrHandler0:
     End Sub
 
     Private Sub lblSP_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblSP.MouseDown
-        mnuUOM.Tag = CStr(1)
+        mnuUOM.Tag = "1"
         If ControlContext.PercentSP.value Then
             mnuPercent.Checked = True
             mnuProcess.Checked = False
@@ -450,21 +449,21 @@ ErrHandler0:
     Public Sub mnuPercent_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPercent.Click
         ' An unset Tag matches no case, and then nothing changes.
         Select Case mnuUOM.Tag
-            Case CStr(1)
+            Case "1"
                 ControlContext.PercentSP.value = True
-            Case CStr(2)
+            Case "2"
                 ControlContext.PercentPV.value = True
-            Case CStr(3)
+            Case "3"
                 ControlContext.PercentOP.value = True
         End Select
     End Sub
     Public Sub mnuProcess_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuProcess.Click
         Select Case mnuUOM.Tag
-            Case CStr(1)
+            Case "1"
                 ControlContext.PercentSP.value = False
-            Case CStr(2)
+            Case "2"
                 ControlContext.PercentPV.value = False
-            Case CStr(3)
+            Case "3"
                 ControlContext.PercentOP.value = False
         End Select
     End Sub

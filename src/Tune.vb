@@ -207,8 +207,8 @@ InitError:
         ConvTuning(params, Alg, False)
         If params.Alg = ControlAlg.Invalid Then Exit Sub
         Gain = params.Gain
-        IntegralTime = CDbl(params.IntegralTime)
-        DerivTime = CDbl(params.DerivTime)
+        IntegralTime = params.IntegralTime
+        DerivTime = params.DerivTime
 		' The closed-loop path keeps the controller's current action and never flips the gain
 		' sign, unlike the open-loop path.
 		Action = ControlContext.Action.value
@@ -373,8 +373,8 @@ InitError:
         If params.Alg = ControlAlg.Invalid Then Exit Sub
 
         Gain = params.Gain
-        IntegralTime = CDbl(params.IntegralTime)
-        DerivTime = CDbl(params.DerivTime)
+        IntegralTime = params.IntegralTime
+        DerivTime = params.DerivTime
 
 		' A negative process gain yields a negative controller gain. It is stored as its
 		' magnitude, with the action set to Direct.
@@ -529,39 +529,31 @@ InitError:
     End Sub
 
     Private Sub cmbDeadTimeUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbDeadTimeUOM.SelectedIndexChanged
-        Dim Result As Object
         If Not IsInit Then Exit Sub
-        Result = TimeFromMin(DeadTime, cmbDeadTimeUOM.Text)
         If txtDeadTime.Text <> "" Then
-            txtDeadTime.Text = Utils.FormatAsString(Result, "#########0.######")
+            txtDeadTime.Text = Utils.FormatAsString(TimeFromMin(DeadTime, cmbDeadTimeUOM.Text), "#########0.######")
         End If
 
     End Sub
 
     Private Sub cmbTimeConstantUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbTimeConstantUOM.SelectedIndexChanged
-        Dim Result As Object
         If Not IsInit Then Exit Sub
-        Result = TimeFromMin(TimeConstant, cmbTimeConstantUOM.Text)
         If txtTimeConstant.Text <> "" Then
-            txtTimeConstant.Text = Utils.FormatAsString(Result, "#########0.######")
+            txtTimeConstant.Text = Utils.FormatAsString(TimeFromMin(TimeConstant, cmbTimeConstantUOM.Text), "#########0.######")
         End If
     End Sub
 
     Private Sub cmbIntegralTimeUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbIntegralTimeUOM.SelectedIndexChanged
-        Dim Result As Object
         If Not IsInit Then Exit Sub
-        Result = TimeFromMin(IntegralTime, cmbIntegralTimeUOM.Text)
         If txtIntegralTime.Text <> "" Then
-            txtIntegralTime.Text = Utils.FormatAsString(Result, "#########0.######")
+            txtIntegralTime.Text = Utils.FormatAsString(TimeFromMin(IntegralTime, cmbIntegralTimeUOM.Text), "#########0.######")
         End If
     End Sub
 
     Private Sub cmbDerivTimeUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbDerivTimeUOM.SelectedIndexChanged
-        Dim Result As Object
         If Not IsInit Then Exit Sub
-        Result = TimeFromMin(DerivTime, cmbDerivTimeUOM.Text)
         If txtDerivTime.Text <> "" Then
-            txtDerivTime.Text = Utils.FormatAsString(Result, "#########0.######")
+            txtDerivTime.Text = Utils.FormatAsString(TimeFromMin(DerivTime, cmbDerivTimeUOM.Text), "#########0.######")
         End If
     End Sub
 
@@ -631,20 +623,16 @@ InitError:
     End Sub
 
     Private Sub cmbIMCLambdaUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbIMCLambdaUOM.SelectedIndexChanged
-        Dim Result As Object
         If Not IsInit Then Exit Sub
-        Result = TimeFromMin(IMCLambda, cmbIMCLambdaUOM.Text)
         If txtIMCLambda.Text <> "" Then
-            txtIMCLambda.Text = Utils.FormatAsString(Result, "#########0.######")
+            txtIMCLambda.Text = Utils.FormatAsString(TimeFromMin(IMCLambda, cmbIMCLambdaUOM.Text), "#########0.######")
         End If
     End Sub
 
     Private Sub cmbUltimatePeriodUOM_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUltimatePeriodUOM.SelectedIndexChanged
-        Dim Result As Object
         If Not IsInit Then Exit Sub
-        Result = TimeFromMin(UltimatePeriod, cmbUltimatePeriodUOM.Text)
         If txtUltimatePeriod.Text <> "" Then
-            txtUltimatePeriod.Text = Utils.FormatAsString(Result, "#########0.######")
+            txtUltimatePeriod.Text = Utils.FormatAsString(TimeFromMin(UltimatePeriod, cmbUltimatePeriodUOM.Text), "#########0.######")
         End If
     End Sub
 
@@ -728,7 +716,7 @@ InitError:
         If IsNumeric(txtStepPercent.Text) Then Result = CDbl(txtStepPercent.Text)
 
         ' Step size is accepted from 0 up to but not including 100 percent of the output range.
-        If Result >= CSng(0) And Result < 100 Then
+        If Result >= 0 And Result < 100 Then
             StepPercent = Result
         Else
             If Not txtStepPercent.Text = "" Then
@@ -745,7 +733,7 @@ InitError:
         Result = -1.0E+15
         If IsNumeric(txtStepPercent2.Text) Then Result = CDbl(txtStepPercent2.Text)
 
-        If Result >= CSng(0) And Result < 100 Then
+        If Result >= 0 And Result < 100 Then
             StepPercent2 = Result
         Else
             If Not txtStepPercent2.Text = "" Then
@@ -844,8 +832,6 @@ InitError:
         Else
             CalcParamsClosedLoop()
         End If
-        IntegralTime = IntegralTime
-        DerivTime = DerivTime
 
         If Math.Abs(Gain) > 0.0000000001 Then
             txtAction.Text = Action
@@ -1021,8 +1007,7 @@ InitError:
             ControlContext.IntegralTime.value = IntegralTime
             ControlContext.DerivTime.value = DerivTime
         Else
-            Dim a As Object
-            a = Utils.ADMsgBox("Autotuning method currently do not support" & vbNewLine & "industrial vendor's PID control algorithms.", MsgBoxStyle.Exclamation, "Error in updating controller")
+            Utils.ADMsgBox("Autotuning method currently do not support" & vbNewLine & "industrial vendor's PID control algorithms.", MsgBoxStyle.Exclamation, "Error in updating controller")
         End If
     End Sub
 
@@ -1123,7 +1108,7 @@ InitError:
         ' Enter commits the active box by running its LostFocus handler without moving focus. Enter is
         ' swallowed in every control, including the ultimate gain and period boxes, which have no
         ' entry in this list. Other keys pass through unchanged.
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Return Then
             Select Case Me.ActiveControl.Name
                 Case "txtOpenLoopGain"
                     txtOpenLoopGain_LostFocus(txtOpenLoopGain, New System.EventArgs())
