@@ -290,21 +290,21 @@ Private Sub UpdateForm()
 End Sub
 
 Private Sub txtSP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
-    Dim SPoValue, PVmax, SPsValue, PVmin, PVminPU, PVmaxPU As Double
+    Dim SPoValue, PVmaxInd, SPsValue, PVminInd, PVmin, PVmax As Double
     ' First, verify that the SP is within the range of the block's
     ' parameters, and if not, then reset the textbox to the limit
-    PVminPU = ControlContext.PVmin.value
-    PVmaxPU = ControlContext.PVmax.value
+    PVmin = ControlContext.PVmin.value
+    PVmax = ControlContext.PVmax.value
     ' Go to process units if in PC
     If ControlContext.PercentSP.value Then
-        PVmin = ControlContext.PVmin.value("CurrentUnits")
-        PVmax = ControlContext.PVmax.value("CurrentUnits")
+        PVminInd = ControlContext.PVmin.value("CurrentUnits")
+        PVmaxInd = ControlContext.PVmax.value("CurrentUnits")
         ' Non-numeric text in percent mode writes nothing, but SPs is still recomputed below from
         ' the current SPo.
         If IsNumeric(txtSP.Text) Then
             ' Percent is mapped linearly onto the PV range. With PVmin 0, PVmax 200 and text 25, 0
             ' + 25 * 200 / 100 = 50 goes into the hidden box.
-            txtSPPU.Text = CStr(PVmin + CDbl(txtSP.Text) * (PVmax - PVmin) / 100)
+            txtSPPU.Text = CStr(PVminInd + CDbl(txtSP.Text) * (PVmaxInd - PVminInd) / 100)
             UpdateValueDiff(ControlContext.Resolve("SPo"), txtSPPU)
             Utils.UpdateValue(ControlContext.Resolve("SP"), txtSPPU)
         End If
@@ -317,8 +317,8 @@ Private Sub txtSP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs 
     ' 200 and SPo 50, SPs becomes 100 * 50 / 200 = 25.
     SPoValue = ControlContext.SPo.value
     ' With a span of 1e-6 or less the division is skipped and SPs keeps its previous value.
-    If PVmaxPU - PVminPU > 0.000001 Then
-        SPsValue = 100 * (SPoValue - PVminPU) / (PVmaxPU - PVminPU)
+    If PVmax - PVmin > 0.000001 Then
+        SPsValue = 100 * (SPoValue - PVmin) / (PVmax - PVmin)
         ' The derived percent is clamped to the limits of SPs itself before it is written.
         If SPsValue > ControlContext.SPs.Upper Then
             ControlContext.SPs.value = ControlContext.SPs.Upper
@@ -332,13 +332,13 @@ End Sub
 
 Private Sub txtOP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOP.LostFocus
     'Get values from the OP textbox
-    Dim OPmanValue, OPminPU, OPmin, OPmaxPU, OPmax As Double
+    Dim OPmanValue, OPmin, OPminInd, OPmax, OPmaxInd As Double
 
     If ControlContext.PercentOP.value Then
-        OPmin = ControlContext.OPmin.value("CurrentUnits")
-        OPmax = ControlContext.OPmax.value("CurrentUnits")
+        OPminInd = ControlContext.OPmin.value("CurrentUnits")
+        OPmaxInd = ControlContext.OPmax.value("CurrentUnits")
         If IsNumeric(txtOP.Text) Then
-            txtOPPU.Text = CStr(OPmin + CDbl(txtOP.Text) * (OPmax - OPmin) / 100)
+            txtOPPU.Text = CStr(OPminInd + CDbl(txtOP.Text) * (OPmaxInd - OPminInd) / 100)
             UpdateValueDiff(ControlContext.Resolve("OPman"), txtOPPU)
         End If
     Else
@@ -353,11 +353,11 @@ Private Sub txtOP_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs 
         Utils.UpdateValue(ControlContext.Resolve("OP"), txtOP)
     End If
     OPmanValue = ControlContext.OPman.value
-    OPminPU = ControlContext.OPmin.value
-    OPmaxPU = ControlContext.OPmax.value
+    OPmin = ControlContext.OPmin.value
+    OPmax = ControlContext.OPmax.value
     ' With OPman 30, OPmin 0 and OPmax 60, OPs becomes 100 * 30 / 60 = 50. A span of 1e-6 or less
     ' leaves OPs unchanged.
-    If OPmaxPU - OPminPU > 0.000001 Then ControlContext.OPs.value = 100 * (OPmanValue - OPminPU) / (OPmaxPU - OPminPU)
+    If OPmax - OPmin > 0.000001 Then ControlContext.OPs.value = 100 * (OPmanValue - OPmin) / (OPmax - OPmin)
 
 End Sub
 

@@ -217,25 +217,25 @@ Public Class FacePlate
 
     Private Sub txtSP_LostFocus(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles txtSP.LostFocus
 
-        Dim PVminPU As Double
-        Dim PVmaxPU As Double
-
         Dim PVmin As Double
         Dim PVmax As Double
+
+        Dim PVminInd As Double
+        Dim PVmaxInd As Double
         Dim SPsValue As Double
         Dim SPoValue As Double
 
 
-        PVminPU = ControlContext.PVmin.value
-        PVmaxPU = ControlContext.PVmax.value
+        PVmin = ControlContext.PVmin.value
+        PVmax = ControlContext.PVmax.value
 
         If ControlContext.PercentSP.value Then
-            PVmin = ControlContext.PVmin.value("CurrentUnits")
-            PVmax = ControlContext.PVmax.value("CurrentUnits")
+            PVminInd = ControlContext.PVmin.value("CurrentUnits")
+            PVmaxInd = ControlContext.PVmax.value("CurrentUnits")
             If IsNumeric(txtSP.Text) Then
                 ' Percent to engineering units: PVmin + pct * (PVmax - PVmin) / 100, e.g. PVmin 0,
                 ' PVmax 200, typed 25 gives 50.
-                txtSPPU.Text = CStr(PVmin + CDbl(txtSP.Text) * (PVmax - PVmin) / 100)
+                txtSPPU.Text = CStr(PVminInd + CDbl(txtSP.Text) * (PVmaxInd - PVminInd) / 100)
                 ' SPo is written before SP. UpdateValueDiff may nudge the text, and SP then
                 ' receives that nudged text.
                 UpdateValueDiff(ControlContext.Resolve("SPo"), txtSPPU)
@@ -252,8 +252,8 @@ Public Class FacePlate
         ' SPs is only recomputed when PVmax exceeds PVmin by
         ' more than 1e-6, which avoids dividing by a zero or inverted range. E.g. PVmin 0, PVmax
         ' 200, SPo 50 gives 25, clamped to the SPs bounds.
-        If PVmaxPU - PVminPU > 0.000001 Then
-            SPsValue = 100 * (SPoValue - PVminPU) / (PVmaxPU - PVminPU)
+        If PVmax - PVmin > 0.000001 Then
+            SPsValue = 100 * (SPoValue - PVmin) / (PVmax - PVmin)
             If SPsValue > ControlContext.SPs.Upper Then
                 ControlContext.SPs.value = ControlContext.SPs.Upper
             ElseIf SPsValue < ControlContext.SPs.Lower Then
